@@ -5,6 +5,11 @@ Partial Module Calcul_BA_EC2
 
 #Region "Affichage interaction Ni Mi"
 
+    <System.Runtime.CompilerServices.Extension()>
+    Private Sub DrawLine(ByVal g As Graphics, ByVal stylo As Pen, ByVal x1 As Double, ByVal y1 As Double, ByVal x2 As Double, ByVal y2 As Double)
+        g.DrawLine(stylo, CSng(x1), CSng(y1), CSng(x2), CSng(y2))
+    End Sub
+
     ''' <summary>
     ''' Draws the N–M interaction curve onto g, in MN on the horizontal axis and MN.m on the
     ''' vertical axis. Ni and Mi are read from row 1 to ncycle. In plane mode columns 1 and 2 hold

@@ -283,7 +283,7 @@ Public Class frmFlecheNuisible
 
     Private Sub BtnHlpbeton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnHlpbeton.Click
         Dim rFormAide As New frmAide
-        General.FichierAide = Form_Aide.FichierAide_Choix_Beton
+        General.FichierAide = 1
         rFormAide.Show()
     End Sub
 
