@@ -172,4 +172,97 @@ Partial Module Calcul_BA_EC2
 
     End Sub
 
+    ''' <summary>
+    ''' Longueur d'ancrage droit Lbd (m) suivant NF EN 1992-1-1 §8.4.4. Longueurs en m, Fed en MN,
+    ''' contraintes en MPa ; Choix_Acier 1 HA, 2 TS ; Mode_Ancrage 1 standard, 2 barre transversale soudée ;
+    ''' Choix_Effort 1 traction, 2 compression ; ELU 1 durable, 2 accidentelle ; Choix_adherence 1 bonne, 2 mauvaise.
+    ''' </summary>
+    Public Sub Ancrage_Droit(ByVal fck As Integer, ByVal fctk As Double, ByVal Choix_Acier As Integer, ByVal Mode_Ancrage As Integer, ByVal φbarre As Double, ByVal a As Double, ByVal C As Double, ByVal C1 As Double, ByVal nbarre As Integer, ByVal σcm As Double, ByVal Choix_Effort As Integer, ByVal ELU As Integer, ByVal Fed As Double, ByVal Choix_adherence As Integer, ByRef Lbd As Double, ByRef note_de_calcul As String, ByRef Editeur As Integer, ByRef msgResult As String, ByRef Verif As Boolean)
+        Dim γc, η_1, η_2, fbd, σsd, lb, cd, Lbd_min As Double
+        Dim α1, α2, α3, α4, α5, α235 As Double
+
+        Select Case Choix_adherence
+            Case 1 'bonne adherence
+                η_1 = 1
+            Case 2 'Adh. sup.30cm des arr.
+                η_1 = 0.7
+        End Select
+        If φbarre > 0.032 Then η_2 = (132 - (φbarre * 1000)) / 100 Else η_2 = 1
+        If fctk > 3.1 Then fctk = 3.1
+
+        Select Case ELU
+            Case 1 'selon fondamentales
+                γc = 1.5
+            Case 2 'selon accidentelles
+                γc = 1.2
+        End Select
+
+        fbd = 2.25 * η_1 * η_2 * fctk / γc
+        σsd = Fed / (nbarre * PI * (φbarre ^ 2) / 4)
+        lb = (φbarre / 4) * (σsd / fbd)
+
+        'coefficients du tableau 8.2 pour une barre droite
+        cd = Min(a / 2, Min(C1, C))
+        α1 = 1
+        α2 = 1 - 0.15 * (cd - φbarre) / φbarre
+        If α2 < 0.7 Then α2 = 0.7
+        If α2 > 1 Then α2 = 1
+        α3 = 1
+        If Mode_Ancrage = 2 Then α4 = 0.7 Else α4 = 1
+        α5 = 1 - 0.04 * σcm
+        If α5 < 0.7 Then α5 = 0.7
+        If α5 > 1 Then α5 = 1
+        If Choix_Effort = 2 Then
+            α2 = 1
+            α5 = 1
+        End If
+        α235 = α2 * α3 * α5
+        If α235 < 0.7 Then α235 = 0.7
+
+        Lbd = α1 * α235 * α4 * lb
+
+        Select Case Choix_Effort
+            Case 1
+                Lbd_min = Max(0.3 * lb, 10 * φbarre)
+            Case 2
+                Lbd_min = Max(0.6 * lb, 10 * φbarre)
+        End Select
+        If Lbd_min < 0.1 Then Lbd_min = 0.1
+
+        If Lbd < Lbd_min Then Lbd = Lbd_min
+        Lbd = Truncate(Lbd * 1000) / 1000
+
+        Lecture_Cfg_Ndc(Editeur, msgResult, Verif)
+        If Verif = False Then Exit Sub
+
+        Dim w As New System.IO.StringWriter
+        Dim r As New To_Rtf.RtfAnsiTextWriter(w, New System.Drawing.Font(System.Drawing.FontFamily.GenericSerif, 12, System.Drawing.FontStyle.Regular))
+        Ndc_Entete(r, "Dimensionnement ancrage droit")
+        Ndc_Chapitre(r, "1 - Rappel des hypothèses", _
+                     "Béton : fck = " + fck.ToString + " MPa - γc = " + γc.ToString + " - fctk05 = " + fctk.ToString + " MPa (borné à 3,1 MPa).", _
+                     "Acier : " + If(Choix_Acier = 2, "treillis soudé", "barres HA") + " - " + nbarre.ToString + " barres Ø = " + (φbarre * 1000).ToString("#0.0") + " mm - ancrage " + _
+                     If(Mode_Ancrage = 2, "avec barre transversale soudée.", "droit standard."), _
+                     "Coffrage : enrobage latéral C1 = " + (C1 * 1000).ToString("#0") + " mm - enrobage vertical C = " + (C * 1000).ToString("#0") + " mm - espacement a = " + (a * 1000).ToString("#0") + " mm.", _
+                     "Adhérence " + If(Choix_adherence = 2, "mauvaise", "bonne") + " - situation " + If(ELU = 2, "accidentelle", "durable") + " - effort de " + If(Choix_Effort = 2, "compression", "traction") + _
+                     " Fed = " + (Fed * 1000).ToString("#0.00") + " kN - σcm = " + σcm.ToString + " MPa.")
+        Ndc_Chapitre(r, "2 - Résultats")
+        r.WriteStartGroup()
+        Ndc_Ligne_Tableau(r, "Variables", "Unité", "Valeur", "Observations")
+        Ndc_Ligne_Tableau(r, "η1", "", η_1.ToString("#0.00"), "condition d'adhérence")
+        Ndc_Ligne_Tableau(r, "η2", "", η_2.ToString("#0.00"), "fonction du diamètre de la barre")
+        Ndc_Ligne_Tableau(r, "fbd", "MPa", fbd.ToString("#0.00"), "contrainte ultime d'adhérence - Eq(8.2)")
+        Ndc_Ligne_Tableau(r, "σsd", "MPa", σsd.ToString("#0.0"), "contrainte de calcul dans la barre")
+        Ndc_Ligne_Tableau(r, "lb,rqd", "mm", (lb * 1000).ToString("#0.0"), "longueur d'ancrage de référence - Eq(8.3)")
+        Ndc_Ligne_Tableau(r, "cd", "mm", (cd * 1000).ToString("#0.0"), "enrobage à prendre en compte - figure 8.3")
+        Ndc_Ligne_Tableau(r, "α1", "", α1.ToString("#0.00"), "effet de la forme des barres")
+        Ndc_Ligne_Tableau(r, "α2", "", α2.ToString("#0.00"), "effet de l'enrobage")
+        Ndc_Ligne_Tableau(r, "α3", "", α3.ToString("#0.00"), "confinement par armatures transversales")
+        Ndc_Ligne_Tableau(r, "α4", "", α4.ToString("#0.00"), "barres transversales soudées")
+        Ndc_Ligne_Tableau(r, "α5", "", α5.ToString("#0.00"), "confinement par compression transversale")
+        Ndc_Ligne_Tableau(r, "lb,min", "mm", (Lbd_min * 1000).ToString("#0.0"), "longueur d'ancrage minimale - Eq(8.6) et (8.7)")
+        Ndc_Ligne_Tableau(r, "Lbd", "mm", (Lbd * 1000).ToString("#0.0"), "longueur d'ancrage de calcul - Eq(8.4)")
+        r.WriteEndGroup()
+        Ndc_Ecriture(r, w, "AncrageDroit", note_de_calcul, msgResult)
+    End Sub
+
 End Module

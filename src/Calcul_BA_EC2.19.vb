@@ -103,4 +103,65 @@ Partial Module Calcul_BA_EC2
         Ecriture_Ndc_Fleche_Nuisible(fck, fctm, Ecm, b, h, L, Choix_typo, Mp, Mc, Mr, Mq, Ψ2, n, As1, d, Ψ, Ψjour, Ev, fctm_fl, yG_n, yG, Y, I_homog, I_brut, Icr, Mcr, Zeta_t, Zeta_i, Zeta_v, W_fiss_t, W_nonfiss_t, W_t, W_fiss_i, W_nonfiss_i, W_i, W_fiss_v, W_nonfiss_v, W_v, W_avant, Wnuisible, LimFl, note_de_calcul, Editeur, msgResult, Verif)
     End Sub
 
+    ''' <summary>
+    ''' Coefficient de fluage suivant l'annexe B de NF EN 1992-1-1. Classe_Ciment 0 S, 1 N, 2 R ;
+    ''' fcm en MPa ; t0 en jours ; tinf indice de durée (0 à 3 pour 10, 25, 50 et 100 ans) ; RH en % ;
+    ''' bw et h en m. Rend φ0 (Phi0) et φ(t∞,t0) (PhiInf).
+    ''' </summary>
+    Public Sub Fluage(ByVal Classe_Ciment As Integer, ByVal fcm As Double, ByVal t0 As Integer, ByVal tinf As Integer, ByVal RH As Integer, ByVal bw As Double, ByVal h As Double, ByRef Phi0 As Double, ByRef PhiInf As Double, ByRef note_de_calcul As String, ByRef Editeur As Integer, ByRef msgResult As String, ByRef Verif As Boolean)
+        Dim Durees() As Integer = {10, 25, 50, 100}
+        If Classe_Ciment < 0 Or Classe_Ciment > 2 Or tinf < 0 Or tinf > 3 Or RH <= 0 Or RH > 100 Or t0 <= 0 Or bw <= 0 Or h <= 0 Or fcm <= 0 Then
+            MessageBox.Show("Calcul arrêté." & Environment.NewLine & "Données du fluage incorrectement renseignées", "Module calcul coefficient de fluage", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Verif = False
+            Exit Sub
+        End If
+        Dim t As Double = Durees(tinf) * 365
+        ' rayon moyen h0 = 2.Ac/u en mm
+        Dim h0 As Double = 2 * bw * h / (2 * (bw + h)) * 1000
+        Dim α1 As Double = (35 / fcm) ^ 0.7
+        Dim α2 As Double = (35 / fcm) ^ 0.2
+        Dim α3 As Double = (35 / fcm) ^ 0.5
+        Dim φRH, βH As Double
+        If fcm <= 35 Then
+            φRH = 1 + (1 - RH / 100) / (0.1 * h0 ^ (1 / 3))
+            βH = Math.Min(1.5 * (1 + (0.012 * RH) ^ 18) * h0 + 250, 1500)
+        Else
+            φRH = (1 + (1 - RH / 100) / (0.1 * h0 ^ (1 / 3)) * α1) * α2
+            βH = Math.Min(1.5 * (1 + (0.012 * RH) ^ 18) * h0 + 250 * α3, 1500 * α3)
+        End If
+        Dim βfcm As Double = 16.8 / Math.Sqrt(fcm)
+        ' âge du béton corrigé suivant le type de ciment - Eq(B.9) : α = -1 (S), 0 (N), 1 (R)
+        Dim t0_corrige As Double = Math.Max(t0 * (9 / (2 + t0 ^ 1.2) + 1) ^ (Classe_Ciment - 1), 0.5)
+        Dim βt0 As Double = 1 / (0.1 + t0_corrige ^ 0.2)
+        Phi0 = φRH * βfcm * βt0
+        Dim βc As Double = ((t - t0) / (βH + t - t0)) ^ 0.3
+        PhiInf = Phi0 * βc
+
+        Lecture_Cfg_Ndc(Editeur, msgResult, Verif)
+        If Verif = False Then Exit Sub
+
+        Dim w As New System.IO.StringWriter
+        Dim r As New To_Rtf.RtfAnsiTextWriter(w, New System.Drawing.Font(System.Drawing.FontFamily.GenericSerif, 12, System.Drawing.FontStyle.Regular))
+        Ndc_Entete(r, "Coefficient de fluage - Annexe B")
+        Ndc_Chapitre(r, "1 - Rappel des hypothèses", _
+                     "Béton : fcm = " + fcm.ToString + " MPa - ciment de classe " + {"S", "N", "R"}(Classe_Ciment) + ".", _
+                     "Section : bw = " + (bw * 100).ToString("#0.0") + " cm - h = " + (h * 100).ToString("#0.0") + " cm.", _
+                     "Humidité relative RH = " + RH.ToString + " % - âge au chargement t0 = " + t0.ToString + " jours - durée t = " + Durees(tinf).ToString + " ans.")
+        Ndc_Chapitre(r, "2 - Résultats")
+        r.WriteStartGroup()
+        Ndc_Ligne_Tableau(r, "Variables", "Unité", "Valeur", "Observations")
+        Ndc_Ligne_Tableau(r, "h0", "mm", h0.ToString("#0.0"), "rayon moyen 2.Ac/u")
+        If fcm > 35 Then Ndc_Ligne_Tableau(r, "α1 / α2 / α3", "", α1.ToString("#0.000") + " / " + α2.ToString("#0.000") + " / " + α3.ToString("#0.000"), "influence de la résistance du béton - Eq(B.8c)")
+        Ndc_Ligne_Tableau(r, "φRH", "", φRH.ToString("#0.000"), "influence de l'humidité relative - Eq(B.3)")
+        Ndc_Ligne_Tableau(r, "β(fcm)", "", βfcm.ToString("#0.000"), "influence de la résistance du béton - Eq(B.4)")
+        Ndc_Ligne_Tableau(r, "t0", "jours", t0_corrige.ToString("#0.00"), "âge corrigé suivant le type de ciment - Eq(B.9)")
+        Ndc_Ligne_Tableau(r, "β(t0)", "", βt0.ToString("#0.000"), "influence de l'âge au chargement - Eq(B.5)")
+        Ndc_Ligne_Tableau(r, "φ0", "", Phi0.ToString("#0.000"), "coefficient de fluage conventionnel - Eq(B.2)")
+        Ndc_Ligne_Tableau(r, "βH", "", βH.ToString("#0.0"), "Eq(B.8)")
+        Ndc_Ligne_Tableau(r, "βc(t,t0)", "", βc.ToString("#0.000"), "développement du fluage - Eq(B.7)")
+        Ndc_Ligne_Tableau(r, "φ(t,t0)", "", PhiInf.ToString("#0.000"), "coefficient de fluage à " + Durees(tinf).ToString + " ans - Eq(B.1)")
+        r.WriteEndGroup()
+        Ndc_Ecriture(r, w, "Fluage", note_de_calcul, msgResult)
+    End Sub
+
 End Module

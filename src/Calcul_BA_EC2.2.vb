@@ -463,6 +463,101 @@ Partial Module Calcul_BA_EC2
     End Sub
 
     ''' <summary>
+    ''' Moments résistants d'une section rectangulaire en flexion simple (MN.m). Longueurs en m, aciers
+    ''' en m², contraintes en MPa ; fcd = 1000 et fyd = 1000 : valeurs déduites de fck et fyk avec les γ
+    ''' de la configuration ; classe 1, 2, 3 = A, B, C. MrELU : diagramme rectangulaire du béton et loi
+    ''' à palier incliné de l'acier ; MrELS06 et MrELS1 : section fissurée élastique, contrainte du béton
+    ''' limitée à 0,6.fck et à fcd.
+    ''' </summary>
+    Public Sub Moment_Resistant(ByVal fck As Integer, ByVal fcd As Double, ByVal fyk As Integer, ByVal fyd As Double, ByVal classe As Integer, _
+                                ByVal b As Double, ByVal ha As Double, ByVal Csup As Double, ByVal Cinf As Double, ByVal Asup_ELS As Double, ByVal Ainf_ELS As Double, _
+                                ByRef MrELU As Double, ByRef MrELS1 As Double, ByRef MrELS06 As Double, _
+                                ByRef note_de_calcul As String, ByRef Editeur As Integer, ByRef msgResult As String, ByRef Verif As Boolean)
+        Dim Texte As String = String.Empty
+        Dim γc, γs, ρs, Es, k(2), εuk(2), kTS(2), εukTS(2) As Double
+        Lecture_Fichier_Cfg_ini(IO.Directory.GetCurrentDirectory().ToString + "\cfg_CalculetteBA.ini", Texte, Texte, 0, 0, Texte, msgResult, Texte, Editeur, _
+                                γc, 0, 0, ρs, Es, γs, 0, k(0), k(1), k(2), εuk(0), εuk(1), εuk(2), kTS(0), kTS(1), kTS(2), εukTS(0), εukTS(1), εukTS(2), Verif)
+        If Verif = False Then Exit Sub
+        If classe < 1 Or classe > 3 Then
+            MessageBox.Show("Calcul arrêté." & Environment.NewLine & "Classe d'acier incorrectement renseignée", "Module calcul moment résistant", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Verif = False
+            Exit Sub
+        End If
+
+        'caractéristiques du béton (diagramme rectangulaire)
+        Dim η As Double = 1
+        Dim λ As Double = 0.8
+        Dim εcu3 As Double = 0.0035
+        If fck > 50 Then
+            η = 1 - (fck - 50) / 200
+            λ = 0.8 - (fck - 50) / 400
+            εcu3 = (2.6 + 35 * ((90 - fck) / 100) ^ 4) / 1000
+        End If
+        If fcd = 1000 Then fcd = fck / γc
+        If fyd = 1000 Then fyd = fyk / γs
+
+        'loi de l'acier à palier incliné : σs(εs) pour εs ≤ εud = 0,9.εuk
+        Dim εyd As Double = fyd / Es
+        Dim εud As Double = 0.9 * εuk(classe - 1)
+        Dim σs = Function(ε As Double) As Double
+                     If Math.Abs(ε) <= εyd Then Return Es * ε
+                     Return Math.Sign(ε) * (fyd + (k(classe - 1) - 1) * fyd * (Math.Min(Math.Abs(ε), εud) - εyd) / (εuk(classe - 1) - εyd))
+                 End Function
+
+        'recherche de l'axe neutre x par dichotomie (pivot A si x < xAB, pivot B sinon)
+        Dim d As Double = ha - Cinf
+        Dim xAB As Double = εcu3 / (εcu3 + εud) * d
+        Dim x, εc, εs1, Fc, Fs1, Fs2, xmin, xmax As Double
+        xmin = 0
+        xmax = ha
+        For i As Integer = 1 To 100
+            x = (xmin + xmax) / 2
+            If x < xAB Then
+                εs1 = εud
+                εc = εud * x / (d - x)
+            Else
+                εc = εcu3
+                εs1 = εcu3 * (d - x) / x
+            End If
+            Fc = λ * x * b * η * fcd
+            Fs1 = Ainf_ELS * σs(εs1)
+            Fs2 = Asup_ELS * σs(εc * (x - Csup) / x)
+            If Fc + Fs2 > Fs1 Then xmax = x Else xmin = x
+        Next
+        MrELU = Fc * (d - λ * x / 2) + Fs2 * (d - Csup)
+
+        'section fissurée élastique (n = 15) : contrainte du béton sous un moment unité
+        Dim xs, Ishr, σc1, σsInf, σsSup As Double
+        Calcul_Contrainte_Flexion_Simple(b, Asup_ELS, Ainf_ELS, 1, Csup, Cinf, ha, xs, Ishr, σc1, σsInf, σsSup)
+        MrELS06 = 0.6 * fck / σc1
+        MrELS1 = fcd / σc1
+
+        Dim w As New IO.StringWriter
+        Dim r As New To_Rtf.RtfAnsiTextWriter(w, New Font(FontFamily.GenericSerif, 12, FontStyle.Regular))
+        Ndc_Entete(r, "Moment résistant section rectangulaire")
+        Ndc_Chapitre(r, "1 - Rappel des hypothèses", _
+                     "Béton : fck = " + fck.ToString + " MPa - fcd = " + fcd.ToString("#0.00") + " MPa - η = " + η.ToString("#0.00") + " - λ = " + λ.ToString("#0.00") + " - εcu3 = " + (εcu3 * 1000).ToString("#0.00") + " ‰", _
+                     "Acier : fyk = " + fyk.ToString + " MPa - fyd = " + fyd.ToString("#0.0") + " MPa - classe " + {"A", "B", "C"}(classe - 1) + " - k = " + k(classe - 1).ToString("#0.00") + _
+                     " - εuk = " + (εuk(classe - 1) * 100).ToString("#0.00") + " % - Es = " + Es.ToString("#0") + " MPa", _
+                     "Coffrage : b = " + (b * 100).ToString("#0.0") + " cm - h = " + (ha * 100).ToString("#0.0") + " cm - Csup = " + (Csup * 100).ToString("#0.0") + " cm - Cinf = " + (Cinf * 100).ToString("#0.0") + " cm", _
+                     "Aciers : Asup = " + (Asup_ELS * 10000).ToString("#0.00") + " cm² - Ainf = " + (Ainf_ELS * 10000).ToString("#0.00") + " cm²")
+        Ndc_Chapitre(r, "2 - Résultats")
+        r.WriteStartGroup()
+        Ndc_Ligne_Tableau(r, "Variables", "Unité", "Valeur", "Observations")
+        Ndc_Ligne_Tableau(r, "d", "cm", (d * 100).ToString("#0.0"), "hauteur utile")
+        Ndc_Ligne_Tableau(r, "xu", "cm", (x * 100).ToString("#0.00"), "axe neutre ELU - pivot " + If(x < xAB, "A", "B"))
+        Ndc_Ligne_Tableau(r, "εs1", "‰", (εs1 * 1000).ToString("#0.00"), "allongement des aciers inférieurs")
+        Ndc_Ligne_Tableau(r, "σs1", "MPa", σs(εs1).ToString("#0.0"), "contrainte des aciers inférieurs")
+        Ndc_Ligne_Tableau(r, "MrELU", "kN.m", (MrELU * 1000).ToString("#0.00"), "moment résistant ELU")
+        Ndc_Ligne_Tableau(r, "x", "cm", (xs * 100).ToString("#0.00"), "axe neutre de la section fissurée (n = 15)")
+        Ndc_Ligne_Tableau(r, "I", "cm4", (Ishr * 100000000.0).ToString("#0"), "inertie de la section fissurée")
+        Ndc_Ligne_Tableau(r, "MrELS", "kN.m", (MrELS06 * 1000).ToString("#0.00"), "moment résistant ELS pour σc = 0,6.fck")
+        Ndc_Ligne_Tableau(r, "MrELS", "kN.m", (MrELS1 * 1000).ToString("#0.00"), "moment résistant ELS pour σc = fcd")
+        r.WriteEndGroup()
+        Ndc_Ecriture(r, w, "MrRect", note_de_calcul, msgResult)
+    End Sub
+
+    ''' <summary>
     ''' Dimensionnement flexion simple ELS
     ''' </summary>
     ''' <param name="b"></param>

@@ -50,6 +50,8 @@ Public Class frmFluage
                 CbBeton.Text = CbBeton.Items(13).ToString
         End Select
 
+        CbClasse.SelectedIndex = classe_ciment
+        txtRH.Text = RH.ToString
         lblPhi0.Text = ""
         lblPhiInf.Text = ""
     End Sub

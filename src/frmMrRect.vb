@@ -23,7 +23,7 @@ Public Class frmMrRect
             Calcul_BA_EC2.Moment_Resistant(fck, fcd, fyk, fyd, classe, b, ha, Csup, Cinf, Asup_ELS, Ainf_ELS, MrELU, MrELS1, MrELS06, note_de_calcul, Editeur, msgResult, Verif)
             Beep() ' fin du calcul
 
-            Affichage_Resultat(MrELU, Asup_ELS, MrELS1, MrELS06)
+            Affichage_Resultat(MrELU, Asup_ELS, MrELS06, MrELS1)
 
 
         Catch ex As Exception
@@ -241,7 +241,7 @@ Public Class frmMrRect
 
         'Ajout des classes de béton
 
-        Dim tpBeton() As String = {"C12/15", "C16/20", "C20/25", "C25/30", "C30/37", "C35/45", "C40/50", "C50/60", "C55/67", "C60/75", "C70/85", "C80/95", "C90/105"}
+        Dim tpBeton() As String = {"C12/15", "C16/20", "C20/25", "C25/30", "C30/37", "C35/45", "C40/50", "C45/55", "C50/60", "C55/67", "C60/75", "C70/85", "C80/95", "C90/105"}
         ' Replaces the items set in the designer with the full list of concrete classes.
         CbBeton.Items.Clear()
 
