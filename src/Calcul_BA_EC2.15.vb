@@ -1,6 +1,82 @@
 Partial Module Calcul_BA_EC2
 
     ''' <summary>
+    ''' Diagramme d'interaction N-M (N en MN, M en MN.m) d'une section rectangulaire, carrée
+    ''' (Coffrage 1, 2) ou circulaire (3). Les lits de barres sont donnés par dHA (distance à la face
+    ''' supérieure, m), nbHA et ØHA ; Rehologie_Acier 1 palier horizontal, 2 palier incliné ;
+    ''' Rehologie_Beton 1 bilinéaire (εc3, εcu3), 2 parabole-rectangle (εc2, εcu2) ; Δh épaisseur des
+    ''' bandes (m). Rend ncycle lignes : la ligne 1 est la traction pure, les suivantes les trois
+    ''' balayages ; colonnes 1 et 2 pour les deux faces, ou 42 colonnes (21 inclinaisons de 0 à 90°
+    ''' par face) quand _3D.
+    ''' </summary>
+    Public Sub Interaction_BA(Coffrage As Integer, b As Double, h As Double, fyk As Integer, classe As Integer, dHA() As Double, nbHA() As Integer, ØHA() As Double,
+                              Clat As Double, Rehologie_Acier As Integer, fck As Integer, εc2 As Double, εcu2 As Double, εc3 As Double, εcu3 As Double,
+                              Rehologie_Beton As Integer, Δεb As Double, Δεs As Double, Δh As Double, _3D As Boolean, ByRef ncycle As Integer, ByRef Ni(,) As Double, ByRef Mi(,) As Double)
+        Dim Texte As String = String.Empty
+        Dim Verif As Boolean = True
+        Dim γc, γs, k(2), εuk(2), kTS(2), εukTS(2) As Double
+        Lecture_Fichier_Cfg_ini(IO.Directory.GetCurrentDirectory().ToString + "\cfg_CalculetteBA.ini", Texte, Texte, 0, 0, Texte, Texte, Texte, 0, _
+                                γc, 0, 0, 0, 0, γs, 0, k(0), k(1), k(2), εuk(0), εuk(1), εuk(2), kTS(0), kTS(1), kTS(2), εukTS(0), εukTS(1), εukTS(2), Verif)
+        If Verif = False Then Exit Sub
+        Dim fcd As Double = fck / γc
+        Dim fyd As Double = fyk / γs
+        ' les lois bilinéaire et parabole-rectangle s'appliquent sur toute la hauteur comprimée (λ = 1)
+        Dim λ As Double = 1
+        Dim εcu As Double = If(Rehologie_Beton = 1, εcu3, εcu2)
+        Dim εc As Double = If(Rehologie_Beton = 1, εc3, εc2)
+
+        'nombre d'états de déformation des trois balayages
+        Dim n As Integer = 0
+        Dim ε As Double = 0
+        Do
+            n += 1
+            ε += Δεb
+        Loop While ε < εcu
+        ε = 0.9 * εuk(classe - 1)
+        Do
+            n += 1
+            ε -= Δεs
+        Loop While ε >= 0
+        ε = εcu
+        Do
+            n += 1
+            ε -= Δεb
+        Loop While ε >= εc
+        ncycle = n + 1
+        ReDim Ni(ncycle, If(_3D, 42, 2))
+        ReDim Mi(ncycle, If(_3D, 42, 2))
+
+        If Coffrage = 3 Then
+            'section circulaire : courbe calculée puis symétrique, la ligne 1 en traction pure
+            Dim Nt(2 * n, 1), Mt(2 * n, 1) As Double
+            Dim nc As Integer
+            InterBA_circulaire(b, nbHA, ØHA, dHA, fyd, Rehologie_Acier, k(classe - 1), εuk(classe - 1), fcd, Rehologie_Beton, λ, εc3, εc2, εcu2, εcu3, Δεb, Δεs, nc, Nt, Mt)
+            Dim σs As Double = If(Rehologie_Acier = 1, fyd, fyd + fyd * (k(classe - 1) - 1) * (0.9 * εuk(classe - 1) - fyd / 200000) / (εuk(classe - 1) - fyd / 200000))
+            For j As Integer = 1 To 2
+                Ni(1, j) = -nbHA(1) * Math.PI * ØHA(1) ^ 2 / 4 * σs
+                For i As Integer = 1 To n
+                    Ni(i + 1, j) = Nt(i + (j - 1) * n, 1)
+                    Mi(i + 1, j) = Mt(i + (j - 1) * n, 1)
+                Next
+            Next
+            Exit Sub
+        End If
+
+        Dim l() As Double = Nothing, YdHA() As Double = Nothing, Ass() As Double = Nothing
+        Dim htot, yG, dHA_inf As Double
+        For incl As Integer = 1 To If(_3D, 42, 2)
+            Dim Inversion As Boolean = incl > If(_3D, 21, 1)
+            Dim Angle As Double = If(_3D, ((incl - 1) Mod 21) * Math.PI / 40, 0) + If(Inversion, Math.PI, 0)
+            Param_Geom_3D(Angle, b, h, Δh, l, htot, yG, nbHA, ØHA, dHA, Clat, YdHA, Ass, dHA_inf)
+            'ligne 1 : traction pure, axe neutre rejeté loin au-dessus de la section
+            Calcul_N_M_Interne(Inversion, _3D, -1000 * htot, yG, Δh, l, htot, b, 0, 0.9 * εuk(classe - 1), Ass, YdHA, dHA_inf, fyd, Rehologie_Acier, k(classe - 1), εuk(classe - 1), fcd, Rehologie_Beton, λ, εc3, εc2, 1, Ni, Mi, incl)
+            Dim compteur As Integer = 1
+            Balayage_InterBA(Inversion, _3D, b, l, htot, yG, fcd, Rehologie_Beton, λ, εc3, εc2, Ass, dHA_inf, YdHA, fyd, Rehologie_Acier, k(classe - 1), εuk(classe - 1), εcu,
+                             εc, htot * (1 - εc / εcu), Δεb, Δεs, Δh, compteur, Ni, Mi, incl)
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Builds one interaction curve in column incl by three sweeps of the strain diagram. First, it
     ''' rotates about the lowest bar held at 0.9·εuk while the top strain rises from 0 to εbc. Next,
     ''' the top strain is held at εbc while the steel strain falls to 0 in steps of Δεs. Last, it

@@ -670,4 +670,94 @@ Partial Module Calcul_BA_EC2
 
     End Sub
 
+    ''' <summary>
+    ''' Prédimensionnement d'un poteau en compression centrée. Coffrage 1 carré, 2 rectangulaire,
+    ''' 3 circulaire ; bw plus petite dimension (m) ; Lf longueur de flambement (m) ; Nu effort normal
+    ''' ELU (MN). Chaque méthode cochée (BAEL, Recommandations Professionnelles) donne la section et les
+    ''' aciers dans la note rendue par Chemin_Note (dossier) et Nom_Note ; type_fichier est l'éditeur.
+    ''' </summary>
+    Public Sub Predim_Poteau(ByVal Coffrage As Integer, ByVal bw As Double, ByVal Lf As Double, ByVal fyk As Integer, ByVal Classe As Integer, ByVal fck As Integer, _
+                             ByVal Nu As Double, ByVal BAEL As Boolean, ByVal Thonier As Boolean, ByRef Chemin_Note As String, ByRef type_fichier As Integer, ByRef Nom_Note As String)
+        Dim Verif As Boolean = True
+        Lecture_Cfg_Ndc(type_fichier, Chemin_Note, Verif)
+        If Verif = False Then Exit Sub
+
+        Dim w As New IO.StringWriter
+        Dim r As New To_Rtf.RtfAnsiTextWriter(w, New Font(FontFamily.GenericSerif, 12, FontStyle.Regular))
+        Ndc_Entete(r, "Prédimensionnement poteau")
+        Ndc_Chapitre(r, "1 - Rappel des hypothèses", _
+                     "Coffrage " + {"carré", "rectangulaire", "circulaire"}(Coffrage - 1) + " - dimension minimale bw = " + (bw * 100).ToString("#0") + " cm - longueur de flambement Lf = " + Lf.ToString("#0.00") + " m.", _
+                     "Béton : fck = " + fck.ToString + " MPa - Acier : fyk = " + fyk.ToString + " MPa classe " + {"A", "B", "C"}(Classe - 1) + ".", _
+                     "Effort normal ELU : Nu = " + Nu.ToString("#0.000") + " MN.")
+        If BAEL Then Predim_Poteau_Methode(r, "2 - Règle ""compression centrée"" du BAEL 91", True, Coffrage, bw, Lf, fyk, fck, Nu)
+        If Thonier Then Predim_Poteau_Methode(r, If(BAEL, "3", "2") + " - Méthode simplifiée des Recommandations Professionnelles", False, Coffrage, bw, Lf, fyk, fck, Nu)
+        Ndc_Ecriture(r, w, "PredimPoteau", Nom_Note, Chemin_Note)
+    End Sub
+
+    ''' <summary>
+    ''' Une méthode de prédimensionnement : la section croît par pas de 1 cm (côté, largeur ou diamètre)
+    ''' jusqu'à reprendre Nu avec 1 % d'aciers, puis les aciers nécessaires sont calculés.
+    ''' </summary>
+    Private Sub Predim_Poteau_Methode(ByRef r As To_Rtf.RtfAnsiTextWriter, ByVal Titre As String, ByVal BAEL As Boolean, ByVal Coffrage As Integer, ByVal bw As Double, _
+                                      ByVal Lf As Double, ByVal fyk As Integer, ByVal fck As Integer, ByVal Nu As Double)
+        Dim fcd As Double = If(BAEL, fck / (0.9 * 1.5), fck / 1.5)
+        Dim fyd As Double = fyk / 1.15
+        Dim a, b, λ, α, kh, ks, Ac, Bbeton, Ncap, ρ, As_calc, Amin As Double
+        Dim pas As Integer = 0
+        Dim Coefficient = Function() As Double
+                              'élancement et coefficient α
+                              If Coffrage = 3 Then λ = 4 * Lf / a Else λ = Lf * Math.Sqrt(12) / a
+                              If BAEL Then
+                                  If λ <= 50 Then α = 0.85 / (1 + 0.2 * (λ / 35) ^ 2) Else If λ <= 70 Then α = 0.6 * (50 / λ) ^ 2 Else α = 0
+                                  Return α
+                              End If
+                              If Coffrage = 3 Then
+                                  If λ <= 60 Then α = 0.84 / (1 + (λ / 52) ^ 2) Else If λ <= 120 Then α = (27 / λ) ^ 1.24 Else α = 0
+                                  kh = If(a < 0.6, (0.7 + 0.5 * a) * (1 - 8 * ρ * 0.05 / a), 1)
+                              Else
+                                  If λ <= 60 Then α = 0.86 / (1 + (λ / 62) ^ 2) Else If λ <= 120 Then α = (32 / λ) ^ 1.3 Else α = 0
+                                  kh = If(a < 0.5, (0.75 + 0.5 * a) * (1 - 6 * ρ * 0.05 / a), 1)
+                              End If
+                              ks = If(fyk > 500 And λ > 40, 1.6 - 0.6 * fyk / 500, 1)
+                              Return kh * ks * α
+                          End Function
+        Dim Sections = Sub()
+                           If Coffrage = 3 Then
+                               Ac = Math.PI * a ^ 2 / 4
+                               Bbeton = If(BAEL, Math.PI * (a - 0.02) ^ 2 / 4, Ac)
+                           Else
+                               Ac = a * b
+                               Bbeton = If(BAEL, (a - 0.02) * (b - 0.02), Ac)
+                           End If
+                       End Sub
+
+        'section reprenant Nu avec 1 % d'aciers
+        ρ = 0.01
+        Do
+            a = If(Coffrage = 2, bw, bw + pas / 100)
+            b = If(Coffrage = 2, bw + pas / 100, a)
+            Sections()
+            Ncap = Coefficient() * (Bbeton * fcd + ρ * Ac * fyd)
+            pas += 1
+        Loop Until Ncap >= Nu Or pas > 300 Or (Coffrage = 2 And α = 0)
+        If Ncap < Nu Then
+            Ndc_Chapitre(r, Titre, "λ = " + λ.ToString("#0.0") + " : élancement trop important ou effort trop élevé, pas de section possible.")
+            Exit Sub
+        End If
+
+        'aciers nécessaires dans la section retenue
+        For i As Integer = 1 To 5
+            As_calc = (Nu / Coefficient() - Bbeton * fcd) / fyd
+            ρ = Math.Max(As_calc, 0) / Ac
+        Next
+        If BAEL Then Amin = Math.Max(0.0004 * If(Coffrage = 3, Math.PI * a, 2 * (a + b)), 0.002 * Ac) Else Amin = Math.Max(0.1 * Nu / fyd, 0.002 * Ac)
+
+        Ndc_Chapitre(r, Titre, _
+                     "Elancement λ = " + λ.ToString("#0.00") + " - α = " + α.ToString("#0.000") + If(BAEL, "", " - kh = " + kh.ToString("#0.000") + " - ks = " + ks.ToString("#0.000")), _
+                     If(Coffrage = 3, "Diamètre D = " + (a * 100).ToString("#0") + " cm", "Section a x b = " + (a * 100).ToString("#0") + " x " + (b * 100).ToString("#0") + " cm") + _
+                     If(BAEL, " - section réduite Br = ", " - section Ac = ") + (Bbeton * 10000).ToString("#0") + " cm².", _
+                     "Aciers calculés A = " + (Math.Max(As_calc, 0) * 10000).ToString("#0.00") + " cm² - minimum Amin = " + (Amin * 10000).ToString("#0.00") + " cm².", _
+                     "Aciers retenus A = " + (Math.Max(As_calc, Amin) * 10000).ToString("#0.00") + " cm².")
+    End Sub
+
 End Module
