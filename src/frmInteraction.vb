@@ -468,7 +468,7 @@ Public Class frmInteraction
             path = My.Application.Info.DirectoryPath
             Dim psi As New System.Diagnostics.ProcessStartInfo("AcroRd32.exe")
             psi.WindowStyle = ProcessWindowStyle.Normal
-            psi.Arguments = path & "\Notice_calculette_beton_arme.pdf"
+            psi.Arguments = path & "\Aide_calculette_beton_arme.pdf"
             System.Diagnostics.Process.Start(psi.Arguments)
         Catch ex As Exception
             Dim msg As String : msg = "Impossible d'afficher la notice du logiciel!" & Environment.NewLine & _
@@ -496,6 +496,23 @@ Public Class frmInteraction
     Private Sub BtnHlpEleCalcul_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnHlpEleCalcul.Click
         Dim freader As New frmAide
         General.FichierAide = 11 : freader.Show()
+    End Sub
+
+    Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
+        ' Rien à imprimer avant un calcul.
+        If ncycle <= 1 Then Exit Sub
+        Dim Document As New System.Drawing.Printing.PrintDocument
+        AddHandler Document.PrintPage, AddressOf Impression_Page
+        Dim Dialogue As New PrintDialog
+        Dialogue.Document = Document
+        If Dialogue.ShowDialog() = DialogResult.OK Then Document.Print()
+    End Sub
+
+    ''' <summary>
+    ''' Trace sur la page imprimée la courbe affichée, sur la feuille fixe de 530 x 330 (support 2).
+    ''' </summary>
+    Friend Sub Impression_Page(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        Calcul_BA_EC2.Affichage_Interaction(e.Graphics, 2, ncycle, Ni, Mi, _3D, Rbtn3DMx0.Checked, 42)
     End Sub
 
     Private Sub PbInter_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PbInter.Paint

@@ -711,7 +711,7 @@ Partial Public Class frmPoteau
 
 #Region "FORMULAIRE"
 
-    Private Sub frmPoteau_Load(sender As Object, e As EventArgs)
+    Private Sub frmPoteau_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Effacement_Variables()
         BtnEdit.Visible = False
 
@@ -816,7 +816,7 @@ Partial Public Class frmPoteau
         fenetre.Show()
     End Sub
 
-    Private Sub frmPoteau_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub frmPoteau_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         frmMenu.Visible = True
     End Sub
 

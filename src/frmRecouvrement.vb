@@ -473,6 +473,12 @@ Public Class frmRecouvrement
         Aide.Show()
     End Sub
 
+    Private Sub BtnHlpAcier_Click(sender As Object, e As EventArgs) Handles BtnHlpAcier.Click
+        Dim Aide As New frmAide
+        FichierAide = 2
+        Aide.Show()
+    End Sub
+
     ''' <summary>
     ''' The Fed box, the bar-count box and their labels are shown only when the stress comes from a
     ''' given force.

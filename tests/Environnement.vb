@@ -1,0 +1,31 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Dossier courant neuf, avec Aide.zip, où le menu crée data, resultat et cfg_CalculetteBA.ini.
+''' </summary>
+Module Environnement
+    Private Dossier As String
+
+    Function Dossier_Frais() As String
+        Dim d As String = Path.Combine(Path.GetTempPath(), "calculette_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(d)
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Aide.zip"), Path.Combine(d, "Aide.zip"))
+        Directory.SetCurrentDirectory(d)
+        Return d
+    End Function
+
+    ''' <summary>Un seul dossier pour les calculs, préparé par le démarrage du menu.</summary>
+    Sub Preparer()
+        If Dossier Is Nothing Then
+            Dossier = Dossier_Frais()
+            Dim m As New frmMenu
+            m.Show()
+            m.Dispose()
+        End If
+        Directory.SetCurrentDirectory(Dossier)
+    End Sub
+
+    Function Notes() As String()
+        Return Directory.GetFiles(Path.Combine(Dossier, "resultat"))
+    End Function
+End Module
