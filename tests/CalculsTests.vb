@@ -172,4 +172,40 @@ Public Class CalculsTests
         f.Dispose()
     End Sub
 
+    <Fact>
+    Sub Ancrage_courbe_donne_Lbd_et_une_note_qui_le_nomme()
+        ' HA 8, C25/30, Fed 20 kN : lb,rqd = 294,7 mm ; g = min(a/2 ; C1) = 30 mm > 3Ø donne α1 = 0,7,
+        ' α2 = 1 - 0,15 (30 - 24) / 8 = 0,8875 ; Lbd = 0,7 x 0,8875 x 294,7 = 183 mm.
+        Dim f As New frmAncrageCourbe
+        f.Show()
+        f.txtNbBarres.Text = "1" : f.Txta.Text = "100" : f.TxtC1.Text = "30" : f.TxtDM.Text = "32" : f.TxtLA.Text = "100" : f.TxtFed.Text = "20"
+        f.BtnCalcul.PerformClick()
+        Assert.Equal("Longueur d'ancrage de calcul  Lbd  = 183 mm", f.LblLongueurAncrage.Text)
+        Dim note = Note_La_Plus_Recente()
+        Assert.Contains("Dimensionnement ancrage courbe", note)
+        Assert.Contains("Lbd", note)
+        Assert.Contains("183,0", note)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Sub Fleche_nuisible_et_sa_limite_dans_la_fenetre_et_la_note()
+        ' 30 x 50, d = 0,45 m, As = 10 cm², L = 6 m, C25/30, n = 15 : Mcr = 45,3 kN.m ;
+        ' Wt = 12,45 mm, Wi = 2,21 mm, Wv = 5,90 mm, pose retardée (Ψ = 1) : Wnuisible = 6,55 mm ;
+        ' limite L/500 = 12 mm.
+        Dim f As New frmFlecheNuisible
+        f.Show()
+        f.CbBeton.SelectedIndex = 3
+        f.txtb.Text = "0,3" : f.txtH.Text = "0,5" : f.TxtL.Text = "6" : f.Txtd.Text = "0,45" : f.TxtAs.Text = "10"
+        f.TxtMp.Text = "50" : f.TxtMc.Text = "10" : f.TxtMr.Text = "10" : f.TxtMq.Text = "40" : f.txtPsi2.Text = "0,3"
+        f.BtnCalcul.PerformClick()
+        Assert.Equal("W nuisible  = 6,6 mm < 12,0 mm = limite de flèche - Résultat satisfaisant", f.LblResult.Text)
+        Dim note = Note_La_Plus_Recente()
+        Assert.Contains("Wnuisible", note)
+        Assert.Contains("6,55", note)
+        Assert.Contains("LimFl", note)
+        Assert.Contains("12,00", note)
+        f.Dispose()
+    End Sub
+
 End Class
