@@ -38,7 +38,7 @@ Public Class frmAide
 
         ' The path starts from the current working directory, which may differ from the
         ' executable's folder.
-        Dim Fio As New FileInfo(Directory.GetCurrentDirectory.ToString & "\aide\" & nomFichier)
+        Dim Fio As New FileInfo(Directory.GetCurrentDirectory.ToString & "\Aide\" & nomFichier)
         DisplayHTMLDoc(Fio.FullName)
     End Sub
 
