@@ -12,65 +12,18 @@ Partial Public Class frmPoteau
         'Déclaration des variables
         Dim test As Boolean = True
 
-        Dim type_section As Integer
-        Dim materiaux As Integer
-        Dim type_calcul_ELS As Integer
-        Dim cas_prise_en_compte_fluage As Integer
-        Dim ComboFleche, nb_iter_ferraillage As Integer
+        Dim Coffrage, fyk, classe, fck, fcm, Ecm, typeEffort, Classe_Ciment, t0, tinf, RH As Integer
+        Dim b, h, εc1, εcu1, εc3, εcu3, L, Kx, Ky As Double
+        Dim I1g, L1g, µ1g, I1d, L1d, µ1d, I1b, L1b, I2g, L2g, µ2g, I2d, L2d, µ2d, I2h, L2h As Double
+        Dim Nu, Mu1x, Mu2x, Nsqp, Msqp1x, Msqp2x, C0x, Mg, Ng, Mq, Nq, φinf, ΔN As Double
+        Dim ImperAN, Isole, Contrevente, PPpoteau, PhiImpose, General, GeneralFluage, Rigidite, Courbure As Boolean
+        Dim dHA() As Double = Nothing, ØHA() As Double = Nothing, nbha() As Integer = Nothing
 
-        Dim largeur As Double
-        Dim hauteur As Double
-        Dim T_hauteur(0 To 2) As Double
-        Dim T_nb_lit(0 To 2) As Integer
-
-        Dim T_section(0 To 2) As Double
-
-        Dim Es, fyd, Ea, fyd_inf, fyd_sup As Double
-        Dim alpha As Double
-
-        Dim type_courbe_beton, type_courbe_aco As Integer
-
-        Dim nb_lit As Integer
-        Dim Qz, Qy As Double
-        Dim dist_lits_z As Double
-
-        Dim Nc_X As Double
-
-        Dim nb_classe_ELS, type_preci As Integer
-        Dim alphaMaxELS, Nserv, Mxserv, Myserv As Double
-
-        Dim Nrdy, Mrdx, Mrdy As Double
-        Dim pos_def_max, ht, ht_tempo, OMEGA As Double
-
-        Dim Epsilon_sup, Epsilon_inf As Double
-        Dim Nser, Mxser, Myser As Double
-
-        ' Starts true, so curvature display is allowed unless Lecture or Verif_Poteau turns it
-        ' off.
+        ' NonLineaire and ELU_nappe receive Verif_Poteau's Section_Verifie and Section_Superieure,
+        ' the two cases in which it writes the curvature file.
         Dim AffichageCourbure As Boolean = True
-        ' NonLineaire and ELU_nappe start false, so the curvature button appears only if the
-        ' analysis sets one of them.
         Dim NonLineaire As Boolean = False
         Dim ELU_nappe As Boolean = False
-
-        Dim ferraillage_existant As Boolean = True
-        Dim ferraillage_min_ELS As Boolean = True
-        Dim fluage_beton As Boolean = False
-        Dim verif_ouver_fissures As Boolean = True
-        Dim contraintes_ELS As Boolean = True
-        Dim ferraillage_ELU As Boolean = True
-        Dim effort_tranchant As Boolean = False
-        Dim ancrage As Boolean = False
-
-        Dim lambda_max, TBielle, ombilic_sup, ombilic_inf As Double
-
-        Dim NNc_X As Double
-        Dim NNc_Y As Double
-        Dim NNMtx As Double
-        Dim NNMty As Double
-
-        Dim Cond_wk As Double
-        Dim Cond_av_wk As Double
 
         ' Both buttons are hidden before any work, so a run that stops on bad input or an
         ' exception never leaves them offered for an earlier result.
@@ -80,13 +33,10 @@ Partial Public Class frmPoteau
         Try
 
             ' Lire les informations de la section
-            Lecture(type_section, largeur, hauteur, ferraillage_existant, ferraillage_min_ELS, nb_lit, materiaux,
-                     T_hauteur, T_nb_lit, T_section, type_calcul_ELS, cas_prise_en_compte_fluage, nb_iter_ferraillage,
-                     Es, fyd, fyd_inf, fyd_sup, dist_lits_z, Ea, alpha, alphaMaxELS, Nserv, Mxserv, Myserv,
-                     Nser, Mxser, Myser, Nrdy, Mrdx, Mrdy, pos_def_max, ht, ht_tempo, OMEGA, Epsilon_sup, Epsilon_inf,
-                     ferraillage_ELU, Qz, Qy, Nc_X, NNc_X, NNc_Y, NNMtx, NNMty, TBielle, lambda_max, ombilic_sup, ombilic_inf,
-                     fluage_beton, nb_classe_ELS, verif_ouver_fissures, Cond_wk, ComboFleche, type_courbe_beton, type_courbe_aco,
-                     type_preci, AffichageCourbure, contraintes_ELS, Cond_av_wk, effort_tranchant, ancrage, test)
+            Lecture(Coffrage, b, h, ImperAN, Isole, fyk, classe, dHA, nbha, ØHA, fck, fcm, Ecm, εc1, εcu1, εc3, εcu3, L, Kx, Ky,
+                    I1g, L1g, µ1g, I1d, L1d, µ1d, I1b, L1b, I2g, L2g, µ2g, I2d, L2d, µ2d, I2h, L2h, Contrevente,
+                    Nu, Mu1x, Mu2x, Nsqp, Msqp1x, Msqp2x, C0x, Mg, Ng, Mq, Nq, PPpoteau, typeEffort, PhiImpose, φinf,
+                    Classe_Ciment, t0, tinf, RH, General, GeneralFluage, ΔN, Rigidite, Courbure, test)
 
             ' Lecture clears test when the form input cannot be read. The run stops here with both
             ' buttons still hidden.
@@ -95,7 +45,7 @@ Partial Public Class frmPoteau
             End If
 
             ' Vérifier la cohérence de section
-            Verification_coherence(type_section, largeur, hauteur, test)
+            Verification_coherence(Coffrage, b, h, test)
 
             ' Same rule for the geometry check: an inconsistent section never reaches
             ' Verif_Poteau.
@@ -103,14 +53,11 @@ Partial Public Class frmPoteau
                 Exit Sub
             End If
 
-            ' Méthode de calcul du béton armé
-            Calcul_BA_EC2.Verif_Poteau(type_calcul_ELS, cas_prise_en_compte_fluage, nb_iter_ferraillage, Es, fyd, fyd_inf, fyd_sup,
-                    nb_lit, materiaux, type_section, largeur, hauteur, ferraillage_existant, ferraillage_min_ELS,
-                    T_hauteur, T_nb_lit, T_section, dist_lits_z, dist_lits_z, Ea, alpha, alphaMaxELS, Nserv, Mxserv, Myserv,
-                    Nser, Mxser, Myser, Nrdy, Mrdx, Mrdy, pos_def_max, ht, ht_tempo, OMEGA, Epsilon_sup, Epsilon_inf,
-                    ferraillage_ELU, Qz, Qy, Nc_X, NNc_X, NNc_Y, NNMtx, NNMty, TBielle, lambda_max, ombilic_sup, ombilic_inf,
-                    fluage_beton, nb_classe_ELS, verif_ouver_fissures, Cond_wk, ComboFleche, type_courbe_beton, type_courbe_aco,
-                    type_preci, AffichageCourbure, contraintes_ELS, Cond_av_wk, effort_tranchant, ancrage,
+            ' Méthode de calcul du béton armé (une seule longueur L dans les deux directions)
+            Calcul_BA_EC2.Verif_Poteau(fck, fcm, Ecm, εc1, εcu1, εc3, εcu3, fyk, classe, Coffrage, b, h, ImperAN, Isole, dHA, nbha, ØHA,
+                    L, L, Kx, Ky, I1g, L1g, µ1g, I1d, L1d, µ1d, I1b, L1b, I2g, L2g, µ2g, I2d, L2d, µ2d, I2h, L2h, Contrevente,
+                    Nu, Mu1x, Mu2x, Nsqp, Msqp1x, Msqp2x, C0x, Mg, Ng, Mq, Nq, PPpoteau, typeEffort, PhiImpose, φinf,
+                    Classe_Ciment, t0, tinf, RH, General, GeneralFluage, ΔN, Rigidite, Courbure,
                     note_de_calcul, Editeur, msgResult, NonLineaire, ELU_nappe)
 
             ' An audible signal that the verification has finished, given before the report is

@@ -678,9 +678,8 @@ Partial Public Class frmPoteau
                 .OverwritePrompt = True
                 .ValidateNames = True
                 .ShowHelp = True
-                ' The start folder depends on the current working directory: from ...\App\bin it
-                ' opens ...\App\data.
-                .InitialDirectory = Directory.GetParent(Directory.GetCurrentDirectory).ToString & "\data"
+                ' The start folder is the data folder that the menu creates in the current directory.
+                .InitialDirectory = Directory.GetCurrentDirectory.ToString & "\data"
                 .Filter = "Fichiers textes (*.txt)|*.txt|Tous les fichiers (*.*)|*.*"
                 .FilterIndex = 1
                 .RestoreDirectory = True

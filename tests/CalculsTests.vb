@@ -49,9 +49,10 @@ Public Class CalculsTests
         ' HA 8, C25/30 : fbd = 2,25 x 1,8 / 1,5 = 2,70 MPa ; σsd = 20 kN / 0,503 cm² = 397,9 MPa ;
         ' lb,rqd = 8/4 x 397,9 / 2,70 = 294,7 mm ; cd = 30 mm donne α2 = 0,59 relevé à 0,7 ; Lbd = 206 mm.
         Dim f = Ancrage_Droit("20")
+        Dim avant = Notes().Length
         f.BtnCalcul.PerformClick()
         Assert.Equal("Longueur d'ancrage de calcul  Lbd  = 206 mm", f.LblLongueurAncrage.Text)
-        Assert.Empty(Notes())
+        Assert.Equal(avant, Notes().Length)
         f.BtnEdit.PerformClick()
         Dim edit = Application.OpenForms.OfType(Of Global.Editeur.frmEdit)().Last()
         Assert.Contains("Dimensionnement ancrage droit", edit.Rtb1.Text)
@@ -59,7 +60,6 @@ Public Class CalculsTests
         Assert.Contains("206,0", edit.Rtb1.Text)
         edit.Dispose()
         f.Dispose()
-        For Each n In Notes() : File.Delete(n) : Next
     End Sub
 
     <Fact>

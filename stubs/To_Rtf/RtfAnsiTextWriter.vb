@@ -147,7 +147,9 @@ Public Class RtfAnsiTextWriter
             png = flux.ToArray()
         End Using
         Dim c = Cible
-        c.Append("{\pict\pngblip\picw" & image.Width & "\pich" & image.Height &
+        ' Une espace suivie d'un mot de contrôle de police avant l'image : le RichTextBox de Mono crée
+        ' alors la ligne qui recevra l'image (sans cela, la deuxième image d'une note ne se charge pas).
+        c.Append(" \fs" & CInt(_fontSize * 2) & "{\pict\pngblip\picw" & image.Width & "\pich" & image.Height &
                  "\picwgoal" & image.Width * 15 & "\pichgoal" & image.Height * 15 & " ")
         For Each octet In png
             c.Append(octet.ToString("x2"))

@@ -1,0 +1,121 @@
+Imports System.Reflection
+
+''' <summary>
+''' Vérification de poteau par frmPoteau, comme le menu l'ouvre.
+''' </summary>
+Public Class PoteauTests
+
+    Sub New()
+        Preparer()
+    End Sub
+
+    Private Shared Function Poteau_30x30() As frmPoteau
+        Dim f As New frmPoteau
+        f.Show()
+        f.Txtbw.Text = "30" : f.TxtNbLit.Text = "2"
+        f.DgvHA.Rows.Add("1", "5", "2", "HA 16")
+        f.DgvHA.Rows.Add("2", "25", "2", "HA 16")
+        f.txtL.Text = "3"
+        f.TxtKflx.Text = "1" : f.TxtKfly.Text = "1"
+        f.TxtNu.Text = "1000" : f.TxtMu1x.Text = "30" : f.TxtMu2x.Text = "30"
+        f.TxtNs.Text = "700" : f.TxtMs1x.Text = "20" : f.TxtMs2x.Text = "20"
+        f.TxtPhiInf.Text = "2" : f.TxtDeltaN.Text = "10"
+        Return f
+    End Function
+
+    ''' <summary>Répond au dialogue de fichier de Mono dès qu'il s'ouvre : nom du fichier, puis OK.</summary>
+    Private Shared Sub Repondre(dialogue As FileDialog, chemin As String)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim champ = Function(nom As String) GetType(FileDialog).GetField(nom, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialogue)
+                               Dim fenetre = CType(champ("form"), Form)
+                               If fenetre Is Nothing OrElse Not fenetre.Visible Then Exit Sub
+                               t.Stop()
+                               CType(champ("fileNameComboBox"), ComboBox).Text = chemin
+                               CType(champ("openSaveButton"), Button).PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
+    <Fact>
+    Sub Poteau_30x30_calcule_sa_note_donne_le_verdict_et_l_editeur_l_affiche()
+        ' As min = max(0,1 x 1 MN / 434,8 MPa ; 0,2 % x 900 cm²) = 2,30 cm² ; λ = 3 / (0,30 / √12) = 34,64 ;
+        ' e0 = θi.l0/2 = 7,5 mm, M0Ed = 30 + 7,5 = 37,5 kN.m, φef = 2 x 25,25 / 37,5 = 1,347.
+        Dim f = Poteau_30x30()
+        Dim avant = Notes().Length
+        f.BtnCalcul.PerformClick()
+        Assert.Equal(avant + 1, Notes().Length)
+        Dim t = f.RtBox.Text
+        Assert.Contains("As mincm²2,30", t)
+        Assert.Contains("34,641", t)
+        Assert.Contains("φef  1,347", t)
+        Assert.Contains("La section du poteau satisfait les conditions de résistances.", t)
+        Assert.True(f.BtnEdit.Visible)
+        Assert.True(f.BtnAffichageCourbure.Visible)
+        f.BtnEdit.PerformClick()
+        Dim edit = Application.OpenForms.OfType(Of Global.Editeur.frmEdit)().Last()
+        Assert.Contains("La section du poteau satisfait", edit.Rtb1.Text)
+        edit.Dispose()
+
+        ' Les courbes courbure/excentricité de la méthode générale, lues dans Courbures.txt.
+        f.BtnAffichageCourbure.PerformClick()
+        Dim c = Application.OpenForms.OfType(Of frmCourbureMethodeGenerale)().Last()
+        Using bmp As New Drawing.Bitmap(c.PbCourbure.Width, c.PbCourbure.Height)
+            c.PbCourbure.DrawToBitmap(bmp, New Drawing.Rectangle(0, 0, bmp.Width, bmp.Height))
+            Dim rouge = False
+            For x = 0 To bmp.Width - 1
+                For y = 0 To bmp.Height - 1
+                    Dim p = bmp.GetPixel(x, y)
+                    If p.R > 200 And p.G < 80 And p.B < 80 Then rouge = True
+                Next
+            Next
+            Assert.True(rouge)
+        End Using
+        c.Dispose()
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Sub Poteau_phi_calcule_par_le_fluage()
+        ' φ calculé (annexe B) : h0 = 150 mm, fcm 33, ciment N, t0 = 28 j, 50 ans, RH 50 % : φ∞ = 2,751 ;
+        ' φef = 2,751 x 25,25 / 37,5 = 1,853.
+        Dim f = Poteau_30x30()
+        f.RbtnPhiCalcule.Checked = True
+        f.txtRH.Text = "50" : f.txtT0.Text = "28" : f.CbTinf.SelectedIndex = 2 : f.CbClasse.SelectedIndex = 1
+        f.BtnCalcul.PerformClick()
+        Assert.Contains("φef  1,853", f.RtBox.Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Sub Poteau_sauvegarde_puis_relit_les_memes_valeurs()
+        Dim f = Poteau_30x30()
+        Dim fichier = Path.Combine(Directory.GetCurrentDirectory(), "data", "poteau.txt")
+        Repondre(f.SaveFileDialog1, "poteau.txt")
+        f.BtnSauvegarde.PerformClick()
+        Assert.True(File.Exists(fichier))
+        f.Dispose()
+
+        Dim g As New frmPoteau
+        g.Show()
+        Repondre(g.OpenFileDialog1, fichier)
+        g.BtnFichier.PerformClick()
+        ' Les champs relus portent les mêmes valeurs ; la relecture affiche les efforts en MN et MN.m.
+        Assert.Equal(30.0, CDbl(g.Txtbw.Text))
+        Assert.Equal(2.0, CDbl(g.TxtNbLit.Text))
+        Assert.Equal(25.0, CDbl(g.DgvHA.Rows(1).Cells(1).Value))
+        Assert.Equal("HA 16", CStr(g.DgvHA.Rows(1).Cells(3).Value))
+        Assert.Equal(3.0, CDbl(g.txtL.Text))
+        Assert.Equal(1.0, CDbl(g.TxtNu.Text))
+        Assert.Equal("MN", g.CbEffNu1.Text)
+        Assert.Equal(0.02, CDbl(g.TxtMs2x.Text))
+        Assert.Equal("MN.m", g.CbEffMs2x.Text)
+        Assert.Equal(2.0, CDbl(g.TxtPhiInf.Text))
+        ' Zéro vide les champs.
+        g.BtnZero.PerformClick()
+        Assert.Equal("", g.Txtbw.Text)
+        Assert.Equal("", g.TxtNu.Text)
+        g.Dispose()
+    End Sub
+
+End Class
