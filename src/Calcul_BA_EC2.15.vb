@@ -64,14 +64,23 @@ Partial Module Calcul_BA_EC2
 
         Dim l() As Double = Nothing, YdHA() As Double = Nothing, Ass() As Double = Nothing
         Dim htot, yG, dHA_inf As Double
+        ' l'autre face : section retournée (chaque lit à h - dHA de la face supérieure), moments inversés
+        Dim dHA_retourne(UBound(dHA)) As Double
+        For i As Integer = 1 To UBound(dHA)
+            dHA_retourne(i) = h - dHA(i)
+        Next
         For incl As Integer = 1 To If(_3D, 42, 2)
             Dim Inversion As Boolean = incl > If(_3D, 21, 1)
-            Dim Angle As Double = If(_3D, ((incl - 1) Mod 21) * Math.PI / 40, 0) + If(Inversion, Math.PI, 0)
-            Param_Geom_3D(Angle, b, h, Δh, l, htot, yG, nbHA, ØHA, dHA, Clat, YdHA, Ass, dHA_inf)
+            ' inclinaisons de 0 à -90° par pas de 4,5° : Param_Geom_3D prend le coin gauche supérieur comme
+            ' fibre la plus comprimée ; à 0°, ses côtés verticaux n'ont pas de pente et les bandes ont la
+            ' largeur b du calcul plan
+            Dim Angle As Double = If(_3D, -((incl - 1) Mod 21) * Math.PI / 40, 0)
+            Dim Bandes_3D As Boolean = _3D AndAlso Angle <> 0
+            Param_Geom_3D(Angle, b, h, Δh, l, htot, yG, nbHA, ØHA, If(Inversion, dHA_retourne, dHA), Clat, YdHA, Ass, dHA_inf)
             'ligne 1 : traction pure, axe neutre rejeté loin au-dessus de la section
-            Calcul_N_M_Interne(Inversion, _3D, -1000 * htot, yG, Δh, l, htot, b, 0, 0.9 * εuk(classe - 1), Ass, YdHA, dHA_inf, fyd, Rehologie_Acier, k(classe - 1), εuk(classe - 1), fcd, Rehologie_Beton, λ, εc3, εc2, 1, Ni, Mi, incl)
+            Calcul_N_M_Interne(Inversion, Bandes_3D, -1000 * htot, yG, Δh, l, htot, b, 0, 0.9 * εuk(classe - 1), Ass, YdHA, dHA_inf, fyd, Rehologie_Acier, k(classe - 1), εuk(classe - 1), fcd, Rehologie_Beton, λ, εc3, εc2, 1, Ni, Mi, incl)
             Dim compteur As Integer = 1
-            Balayage_InterBA(Inversion, _3D, b, l, htot, yG, fcd, Rehologie_Beton, λ, εc3, εc2, Ass, dHA_inf, YdHA, fyd, Rehologie_Acier, k(classe - 1), εuk(classe - 1), εcu,
+            Balayage_InterBA(Inversion, Bandes_3D, b, l, htot, yG, fcd, Rehologie_Beton, λ, εc3, εc2, Ass, dHA_inf, YdHA, fyd, Rehologie_Acier, k(classe - 1), εuk(classe - 1), εcu,
                              εc, htot * (1 - εc / εcu), Δεb, Δεs, Δh, compteur, Ni, Mi, incl)
         Next
     End Sub

@@ -32,14 +32,16 @@ Public Class InteractionTests
 
     <Fact>
     Sub Section_carree_30x30_4HA16_compression_pure_et_moment_positif()
-        ' Compression pure (loi bilinéaire, ε = εc3 = 1,75 ‰) : béton 0,09 m² x fcd 16,67 MPa = 1,500 MN,
-        ' aciers 8,04 cm² x 200 000 x 1,75 ‰ = 350 MPa, soit 0,281 MN : N = 1,781 MN. Le dernier état
-        ' du balayage (pivot C, εb = 2 ‰ au pas de 0,25 ‰) approche cette valeur par dessous.
+        ' Extrémité comprimée (loi bilinéaire, pivot C, dernier pas εb = 2 ‰) : axe neutre à
+        ' 2 ‰ x 15 cm / 0,25 ‰ = 1,20 m ; béton à fcd = 16,67 MPa sur 15 cm puis linéaire jusqu'à
+        ' 1,5/1,75 fcd en pied : 0,30 x 16,67 x (0,15 + 0,15 x 0,9286) = 1,4464 MN ; aciers (2 x 4,02 cm²)
+        ' à 1,917 ‰ et 1,583 ‰ : 383,3 et 316,7 MPa, soit 0,2815 MN ; N = 1,728 MN.
         Dim f = Calcul(False)
         Dim ncycle As Integer = Champ(f, "ncycle")
         Dim Ni(,) As Double = Champ(f, "Ni"), Mi(,) As Double = Champ(f, "Mi")
         Assert.True(ncycle > 60)
-        Assert.InRange(Ni(ncycle, 1), 0.95 * 1.7815, 1.7815)
+        Assert.Equal(1.728, Ni(ncycle, 1), 3)
+        Assert.Equal(Ni(ncycle, 1), Ni(ncycle, 2), 6)
         Dim Mmax As Double = 0
         For i = 1 To ncycle
             Mmax = Math.Max(Mmax, Mi(i, 1))
@@ -72,6 +74,39 @@ Public Class InteractionTests
         Assert.Equal(-Mi(ncycle \ 2, 1), Mi(ncycle \ 2, 2), 6)
         Assert.True(Ni(ncycle, 1) > 1)
         f.Dispose()
+    End Sub
+
+    Private Shared Function Calcul_30x50(_3D As Boolean) As frmInteraction
+        Dim f As New frmInteraction
+        f.Show()
+        If _3D Then f.RbtnCourbeInteraction3D.Checked = True
+        f.RbtnRectangulaire.Checked = True
+        f.Txtbw.Text = "30" : f.Txth.Text = "50"
+        f.DgvHA.Rows.Add("1", "5", "3", "HA 16")
+        f.DgvHA.Rows.Add("2", "45", "3", "HA 20")
+        f.BtnCalcul.PerformClick()
+        Return f
+    End Function
+
+    <Fact>
+    Sub Section_rectangulaire_en_3D_reprend_le_calcul_plan_a_0_degre()
+        ' 30 x 50, 3 HA16 en haut et 3 HA20 en bas : l'inclinaison 0° (colonnes 1 et 22) redonne les deux
+        ' faces du calcul plan ; à 90° (colonne 21) la flexion sur la petite dimension résiste moins.
+        Dim p = Calcul_30x50(False), e = Calcul_30x50(True)
+        Dim ncycle As Integer = Champ(p, "ncycle")
+        Dim Np(,) As Double = Champ(p, "Ni"), Mp(,) As Double = Champ(p, "Mi")
+        Dim Ne(,) As Double = Champ(e, "Ni"), Me3(,) As Double = Champ(e, "Mi")
+        Dim M1, M21 As Double
+        For i = 1 To ncycle
+            Assert.Equal(Np(i, 1), Ne(i, 1), 9)
+            Assert.Equal(Mp(i, 1), Me3(i, 1), 9)
+            Assert.Equal(Mp(i, 2), Me3(i, 22), 9)
+            M1 = Math.Max(M1, Math.Abs(Me3(i, 1)))
+            M21 = Math.Max(M21, Math.Abs(Me3(i, 21)))
+        Next
+        Assert.True(M21 < M1)
+        p.Dispose()
+        e.Dispose()
     End Sub
 
 End Class
