@@ -33,7 +33,7 @@ Public Class frmArmatFlexionComp
         BtnEdit.Visible = False
 
         ' affichage des classes de bétons
-        arr1 = New String() {"C12/15", "C16/20", "C20/25", "C25/30", "C30/37", "C35/45", "C40/50", "C50/60", "C55/67", "C60/75", "C70/85", "C80/95", "C90/105"}
+        arr1 = New String() {"C12/15", "C16/20", "C20/25", "C25/30", "C30/37", "C35/45", "C40/50", "C45/55", "C50/60", "C55/67", "C60/75", "C70/85", "C80/95", "C90/105"}
 
         ' Clearing first replaces the shorter class list set in the designer.
         CbBeton.Items.Clear()

@@ -23,7 +23,7 @@ Public Class frmArmatLongitud
         Next
         BtnEdit.Visible = False
         'Béton
-        Dim tab_beton() As String = {"C12/15", "C16/20", "C20/25", "C25/30", "C30/37", "C35/45", "C40/50", "C50/60", "C55/67", "C60/75", "C70/85", "C80/95", "C90/105"}
+        Dim tab_beton() As String = {"C12/15", "C16/20", "C20/25", "C25/30", "C30/37", "C35/45", "C40/50", "C45/55", "C50/60", "C55/67", "C60/75", "C70/85", "C80/95", "C90/105"}
         'initialisation de combo béton
         CbBeton.Items.Clear()
         For i As Integer = 0 To UBound(tab_beton)
