@@ -1,0 +1,74 @@
+''' <summary>
+''' Armatures de flexion (section rectangulaire, en Té) et flexion composée, par leurs fenêtres.
+''' </summary>
+Public Class FlexionTests
+
+    Sub New()
+        Preparer()
+    End Sub
+
+    Private Shared Function Flexion_Rectangulaire(Mu As String) As frmArmatLongitud
+        Dim f As New frmArmatLongitud
+        f.Show()
+        f.Txtbw.Text = "30" : f.Txth.Text = "50" : f.TxtMu.Text = Mu
+        f.BtnCalcul.PerformClick()
+        Return f
+    End Function
+
+    <Fact>
+    Sub Flexion_simple_rectangulaire_donne_Ainf_et_sa_note()
+        ' 30 x 50, d = 47,5 cm, Mu = 150 kN.m, C25/30, B500B : µ = 0,15 / (0,30 x 0,475² x 16,67) = 0,133 ;
+        ' α = (1 - √(1 - 2µ)) / 0,8 = 0,179 ; z = d (1 - 0,4α) = 44,1 cm ; εs = 3,5 (1 - α)/α = 16,05 ‰
+        ' sur le palier incliné : σs = 434,8 + 434,8 x 0,08 x (16,05 - 2,17) / (50 - 2,17) = 444,9 MPa ;
+        ' Ainf = 0,15 / (0,441 x 444,9) = 7,65 cm².
+        Dim f = Flexion_Rectangulaire("150")
+        Assert.Equal("7,65", f.LblAinf.Text)
+        Assert.Equal("0,00", f.LblAsup.Text)
+        f.BtnEdit.PerformClick()
+        Dim edit = Application.OpenForms.OfType(Of Global.Editeur.frmEdit)().Last()
+        Assert.Contains("Dimensionnement armatures de flexion section rectangulaire", edit.Rtb1.Text)
+        edit.Dispose()
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Sub Flexion_simple_au_dela_de_mu_lim_ajoute_des_aciers_comprimes()
+        ' Mu = 450 kN.m : µ = 0,399, α = 0,688 dépasse αlim = 3,5 / (3,5 + 2,17) = 0,617 :
+        ' acier comprimé à ε = 3,20 ‰, σ = 435,5 MPa ; Asup = (0,45 - 0,4193) / (0,45 x 435,5) = 1,56 cm² ;
+        ' Ainf = (0,30 x 0,475 x 0,8 x 0,617 x 16,67 + Asup x 435,5) / 434,8 = 28,52 cm².
+        Dim f = Flexion_Rectangulaire("450")
+        Assert.Equal("1,56", f.LblAsup.Text)
+        Assert.Equal("28,52", f.LblAinf.Text)
+        f.Dispose()
+    End Sub
+
+    Private Shared Function Flexion_Te(Mu As String) As frmArmatLongitudT
+        Dim f As New frmArmatLongitudT
+        f.Show()
+        f.Txtbw.Text = "30" : f.Txth.Text = "60" : f.Txtb1.Text = "100" : f.Txth1.Text = "15" : f.TxtMu.Text = Mu
+        f.BtnCalcul.PerformClick()
+        Return f
+    End Function
+
+    <Fact>
+    Sub Flexion_Te_axe_neutre_dans_la_table()
+        ' Table 100 x 15, âme 30, h = 60, d = 57,5 cm, C25/30, B500B : Mtu = 1,0 x 0,15 x 16,67 x (0,575 - 0,075)
+        ' = 1,25 MN.m > Mu = 300 kN.m : section rectangulaire de largeur 100 ; µ = 0,0544 < µAB = 0,0561,
+        ' pivot A, σs = 465,9 MPa ; α = 0,070, z = 55,9 cm, Ainf = 0,3 / (0,559 x 465,9) = 11,52 cm².
+        Dim avant = Notes().Length
+        Dim f = Flexion_Te("300")
+        Assert.Equal("11,52", f.LblAinf.Text)
+        Assert.Equal(avant + 1, Notes().Length)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Sub Flexion_Te_axe_neutre_dans_l_ame()
+        ' Mu = 1 400 kN.m > Mtu : débords 0,875 MN.m, âme 0,525 MN.m, µ = 0,318, α = 0,495, εs = 3,57 ‰,
+        ' σs = 435,8 MPa ; Ainf = 0,525 / (0,461 x 435,8) + 0,7 x 0,15 x 16,67 / 435,8 = 66,28 cm².
+        Dim f = Flexion_Te("1400")
+        Assert.Equal("66,28", f.LblAinf.Text)
+        f.Dispose()
+    End Sub
+
+End Class
