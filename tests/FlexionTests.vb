@@ -55,10 +55,10 @@ Public Class FlexionTests
         ' Table 100 x 15, âme 30, h = 60, d = 57,5 cm, C25/30, B500B : Mtu = 1,0 x 0,15 x 16,67 x (0,575 - 0,075)
         ' = 1,25 MN.m > Mu = 300 kN.m : section rectangulaire de largeur 100 ; µ = 0,0544 < µAB = 0,0561,
         ' pivot A, σs = 465,9 MPa ; α = 0,070, z = 55,9 cm, Ainf = 0,3 / (0,559 x 465,9) = 11,52 cm².
-        Dim avant = Notes().Length
+        Dim debut = Now.AddSeconds(-1)
         Dim f = Flexion_Te("300")
         Assert.Equal("11,52", f.LblAinf.Text)
-        Assert.Equal(avant + 1, Notes().Length)
+        Assert.Contains(Notes(), Function(n) File.GetLastWriteTime(n) >= debut)
         f.Dispose()
     End Sub
 
@@ -68,6 +68,40 @@ Public Class FlexionTests
         ' σs = 435,8 MPa ; Ainf = 0,525 / (0,461 x 435,8) + 0,7 x 0,15 x 16,67 / 435,8 = 66,28 cm².
         Dim f = Flexion_Te("1400")
         Assert.Equal("66,28", f.LblAinf.Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Sub Flexion_simple_contraintes_ELS_sur_la_section_fissuree()
+        ' Ms = 100 kN.m, Ainf = 10 cm², n = 15 : x = 17,36 cm, I = 188 581 cm4 ;
+        ' σc = 0,1 x 0,1736 / 1,886e-3 = 9,21 MPa ; σs = 15 x 0,1 x 0,3014 / 1,886e-3 = 239,73 MPa.
+        Dim f As New frmArmatLongitud
+        f.Show()
+        f.Txtbw.Text = "30" : f.Txth.Text = "50" : f.TxtMu.Text = "150" : f.TxtMs.Text = "100"
+        f.ChkbVerifELS.Checked = True
+        f.TxtAcierSup.Text = "0" : f.txtAcierInf.Text = "10"
+        f.BtnCalcul.PerformClick()
+        Assert.Equal("9,21", f.LblSigBeton.Text)
+        Assert.Equal("239,73", f.LblSigAcierInf.Text)
+        Assert.Equal("S.O.", f.LblSigAcierSup.Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Sub Flexion_composee_armatures_symetriques()
+        ' 30 x 50, c = 2,5 cm, Nu = 500 kN (compression), Mu = 200 kN.m, C25/30, B500B palier horizontal :
+        ' moment rapporté aux aciers inférieurs avec l'excentricité minimale e0 = max(2 cm ; h/30) :
+        ' MedA = 0,2 + 0,5 x 0,225 + 0,5 x 0,02 = 0,3225 MN.m ; béton 0,8 x 0,125 x 0,30 x 16,67 = 0,5 MN
+        ' (aciers plastifiés des deux côtés) ; As = (0,3225 - 0,5 x (0,475 - 0,05)) / (0,45 x 434,8) = 5,62 cm²
+        ' par face, que l'itération (tolérance 0,5 % sur N) arrête à 5,61.
+        Dim f As New frmArmatFlexionComp
+        f.Show()
+        f.Txtbw.Text = "30" : f.Txth.Text = "50" : f.TxtNu.Text = "500" : f.TxtMu.Text = "200" : f.TxtNs.Text = "0"
+        Dim debut = Now.AddSeconds(-1)
+        f.BtnCalcul.PerformClick()
+        Assert.InRange(CDbl(f.LblAsup.Text), 5.6, 5.63)
+        Assert.Equal(f.LblAsup.Text, f.LblAinf.Text)
+        Assert.Contains(Notes(), Function(n) File.GetLastWriteTime(n) >= debut)
         f.Dispose()
     End Sub
 

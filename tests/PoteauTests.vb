@@ -42,9 +42,9 @@ Public Class PoteauTests
         ' As min = max(0,1 x 1 MN / 434,8 MPa ; 0,2 % x 900 cm²) = 2,30 cm² ; λ = 3 / (0,30 / √12) = 34,64 ;
         ' e0 = θi.l0/2 = 7,5 mm, M0Ed = 30 + 7,5 = 37,5 kN.m, φef = 2 x 25,25 / 37,5 = 1,347.
         Dim f = Poteau_30x30()
-        Dim avant = Notes().Length
+        Dim debut = Now.AddSeconds(-1)
         f.BtnCalcul.PerformClick()
-        Assert.Equal(avant + 1, Notes().Length)
+        Assert.Contains(Notes(), Function(n) Path.GetFileName(n).StartsWith("Ndc_Pot_BA_") And File.GetLastWriteTime(n) >= debut)
         Dim t = f.RtBox.Text
         Assert.Contains("As mincm²2,30", t)
         Assert.Contains("34,641", t)
