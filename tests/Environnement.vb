@@ -25,6 +25,18 @@ Module Environnement
         Directory.SetCurrentDirectory(Dossier)
     End Sub
 
+    ''' <summary>Répond à la prochaine boîte de message (Mono la montre comme une fenêtre modale).</summary>
+    Sub Repondre_Message(reponse As DialogResult)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim boite = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(fo) fo.GetType().Name.Contains("MessageBox"))
+                               If boite Is Nothing Then Exit Sub
+                               t.Stop()
+                               boite.DialogResult = reponse
+                           End Sub
+        t.Start()
+    End Sub
+
     Function Notes() As String()
         Return Directory.GetFiles(Path.Combine(Dossier, "resultat"))
     End Function
