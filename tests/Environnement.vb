@@ -37,6 +37,17 @@ Module Environnement
         t.Start()
     End Sub
 
+    ''' <summary>Vrai si l'image porte un tracé rouge (les courbes du programme sont tracées en rouge).</summary>
+    Function Trace_Rouge(bmp As Drawing.Bitmap) As Boolean
+        For x = 0 To bmp.Width - 1
+            For y = 0 To bmp.Height - 1
+                Dim c = bmp.GetPixel(x, y)
+                If c.R > 200 And c.G < 80 And c.B < 80 Then Return True
+            Next
+        Next
+        Return False
+    End Function
+
     Function Notes() As String()
         Return Directory.GetFiles(Path.Combine(Dossier, "resultat"))
     End Function

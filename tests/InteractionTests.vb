@@ -52,14 +52,7 @@ Public Class InteractionTests
         Using bmp As New Bitmap(600, 400), g = Graphics.FromImage(bmp)
             g.Clear(Color.White)
             f.Impression_Page(Nothing, New PrintPageEventArgs(g, New Rectangle(0, 0, 600, 400), New Rectangle(0, 0, 600, 400), Nothing))
-            Dim rouge = False
-            For x = 0 To bmp.Width - 1 Step 2
-                For y = 0 To bmp.Height - 1 Step 2
-                    Dim c = bmp.GetPixel(x, y)
-                    If c.R > 200 And c.G < 80 And c.B < 80 Then rouge = True
-                Next
-            Next
-            Assert.True(rouge)
+            Assert.True(Trace_Rouge(bmp))
         End Using
         f.Dispose()
     End Sub

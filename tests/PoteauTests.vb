@@ -62,14 +62,7 @@ Public Class PoteauTests
         Dim c = Application.OpenForms.OfType(Of frmCourbureMethodeGenerale)().Last()
         Using bmp As New Drawing.Bitmap(c.PbCourbure.Width, c.PbCourbure.Height)
             c.PbCourbure.DrawToBitmap(bmp, New Drawing.Rectangle(0, 0, bmp.Width, bmp.Height))
-            Dim rouge = False
-            For x = 0 To bmp.Width - 1
-                For y = 0 To bmp.Height - 1
-                    Dim p = bmp.GetPixel(x, y)
-                    If p.R > 200 And p.G < 80 And p.B < 80 Then rouge = True
-                Next
-            Next
-            Assert.True(rouge)
+            Assert.True(Trace_Rouge(bmp))
         End Using
         c.Dispose()
         f.Dispose()
