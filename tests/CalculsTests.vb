@@ -18,8 +18,10 @@ Public Class CalculsTests
 
     <Fact>
     Sub Section_acier_additionne_les_barres_HA_et_le_treillis()
-        Dim f As New frmSectionAcier
-        f.Show()
+        Dim m As New frmMenu
+        m.Show()
+        m.BtnSectionAcier.PerformClick()
+        Dim f = Application.OpenForms.OfType(Of frmSectionAcier)().Last()
         f.TxtNbHA1.Text = "3" : f.TxtDiamHA1.Text = "12"
         f.TxtNbHA2.Text = "2" : f.TxtDiamHA2.Text = "16"
         f.BtnCalcul.PerformClick()
@@ -35,6 +37,7 @@ Public Class CalculsTests
         Assert.Equal("1,88", f.LblSectionTS.Text)
         Assert.NotEqual("", f.EP1.GetError(f.TxtDiamTS))
         f.Dispose()
+        m.Dispose()
     End Sub
 
     Private Shared Function Ancrage_Droit(Fed As String) As frmAncrageDroit
