@@ -46,7 +46,7 @@ Partial Module Calcul_BA_EC2
             Initialisation_Struct(Duree, Compact_Enrobage, struct)
             'Classe de résistance
             Select Case fck
-                Case Is <= 20 'C20/25
+                Case Is < 20 'C20/25
                     texte = "La résistance minimale à la compression pour une classe d'exposition XC1 est C20/25."
                     MessageBox.Show(texte, "Calcul enrobage", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Verif = False
@@ -69,7 +69,7 @@ Partial Module Calcul_BA_EC2
             Initialisation_Struct(Duree, Compact_Enrobage, struct)
             'Classe de résistance
             Select Case fck
-                Case Is <= 20 'C20/25
+                Case Is < 20 'C20/25
                     texte = "La résistance minimale à la compression pour une classe d'exposition XC1 est C20/25."
                     MessageBox.Show(texte, "Calcul enrobage", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Verif = False

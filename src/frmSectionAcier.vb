@@ -2,7 +2,7 @@ Public Class frmSectionAcier
 
     ''' <summary>
     ''' Section de chaque ligne HA (n·π·Ø²/4) et du treillis soudé (π·Ø²/4 × 100/espacement) en cm²,
-    ''' puis leur total. Une ligne laissée entièrement vide est ignorée.
+    ''' puis le total des lignes HA (le treillis, en cm²/m, garde le sien). Une ligne laissée entièrement vide est ignorée.
     ''' </summary>
     Private Sub BtnCalcul_Click(sender As Object, e As EventArgs) Handles BtnCalcul.Click
         Dim Nb As TextBox() = {TxtNbHA1, TxtNbHA2, TxtNbHA3, TxtNbHA4, TxtDiamTS}
@@ -32,7 +32,7 @@ Public Class frmSectionAcier
 
         For i As Integer = 0 To 4
             Resultat(i).Text = If(Section(i) > 0, Section(i).ToString("#0.00"), "")
-            Total += Math.Round(Section(i), 2)
+            If i < 4 Then Total += Math.Round(Section(i), 2)
         Next
         LblTotal.Text = "Section totale : " & Total.ToString("#0.00") & " cm²"
     End Sub

@@ -23,6 +23,21 @@ Public Class AutresCalculsTests
     End Sub
 
     <Fact>
+    Sub Enrobage_XC1_accepte_C20_25_sa_resistance_minimale()
+        ' C20/25, 50 ans (S4), XC1 : cmin,dur = 15 mm ; cmin,b = Ø10 ; cnom = 15 + Δcdev 10 = 25 mm.
+        Dim f As New frmEnrobage
+        f.Show()
+        f.ChkbX0.Checked = False
+        f.CbBeton.SelectedIndex = 2
+        f.RbtnXc1.Checked = True
+        Using Repondre_Message(DialogResult.OK)
+            f.BtnCalcul.PerformClick()
+        End Using
+        Assert.Equal("2,5", f.lblEnrobage.Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Sub Effort_maximal_par_barre_et_gamma_s_refuse()
         ' HA 8, B500B, situation durable : Fed = 500 / 1,15 x π x 8² / 4 = 21,85 kN.
         Dim f As New frmEffortMaxBarre

@@ -17,21 +17,19 @@ Public Class CalculsTests
     End Function
 
     <Fact>
-    Sub Section_acier_additionne_les_barres_HA_et_le_treillis()
+    Sub Section_acier_additionne_les_barres_HA_et_laisse_le_treillis_en_cm2_par_m()
         Dim m As New frmMenu
         m.Show()
         m.BtnSectionAcier.PerformClick()
         Dim f = Application.OpenForms.OfType(Of frmSectionAcier)().Last()
         f.TxtNbHA1.Text = "3" : f.TxtDiamHA1.Text = "12"
         f.TxtNbHA2.Text = "2" : f.TxtDiamHA2.Text = "16"
+        f.TxtDiamTS.Text = "6" : f.TxtEspTS.Text = "15"
         f.BtnCalcul.PerformClick()
         Assert.Equal("3,39", f.LblSectionHA1.Text)
         Assert.Equal("4,02", f.LblSectionHA2.Text)
-        Assert.Equal("Section totale : 7,41 cm²", f.LblTotal.Text)
-        f.TxtNbHA1.Text = "" : f.TxtDiamHA1.Text = "" : f.TxtNbHA2.Text = "" : f.TxtDiamHA2.Text = ""
-        f.TxtDiamTS.Text = "6" : f.TxtEspTS.Text = "15"
-        f.BtnCalcul.PerformClick()
         Assert.Equal("1,88", f.LblSectionTS.Text)
+        Assert.Equal("Section totale : 7,41 cm²", f.LblTotal.Text)
         f.TxtDiamTS.Text = "x"
         f.BtnCalcul.PerformClick()
         Assert.Equal("1,88", f.LblSectionTS.Text)

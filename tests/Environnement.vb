@@ -25,8 +25,9 @@ Module Environnement
         Directory.SetCurrentDirectory(Dossier)
     End Sub
 
-    ''' <summary>Répond à la prochaine boîte de message (Mono la montre comme une fenêtre modale).</summary>
-    Sub Repondre_Message(reponse As DialogResult)
+    ''' <summary>Répond à la prochaine boîte de message (Mono la montre comme une fenêtre modale) ; disposer
+    ''' la minuterie rendue retire la réponse quand aucune boîte n'est venue.</summary>
+    Function Repondre_Message(reponse As DialogResult) As Timer
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                Dim boite = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(fo) fo.GetType().Name.Contains("MessageBox"))
@@ -35,7 +36,8 @@ Module Environnement
                                boite.DialogResult = reponse
                            End Sub
         t.Start()
-    End Sub
+        Return t
+    End Function
 
     ''' <summary>Vrai si l'image porte un tracé rouge (les courbes du programme sont tracées en rouge).</summary>
     Function Trace_Rouge(bmp As Drawing.Bitmap) As Boolean

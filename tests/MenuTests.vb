@@ -51,6 +51,7 @@ Public Class MenuTests
         f.Show()
         Assert.Equal("Version " & GetType(frmMenu).Assembly.GetName().Version.ToString(), f.LblVersion.Text)
         Assert.Equal(Date.Now.Year.ToString(), f.Label7.Text)
+        Assert.Contains("garantie", f.Label4.Text)
         f.Dispose()
     End Sub
 
