@@ -445,6 +445,7 @@ Partial Module Calcul_BA_EC2
                 ' 0.01 and i = 1 give 0.195.
                 yi = yAN - Δy * i + Δy / 2       'ordonnée du centre d'aire de la bande considérée
                 εs_i = (yi) * εbc / yAN     'déformation dans la bande considérée
+                If εs_i < 0 Then εs_i = 0 ' le béton ne reprend pas de traction : la dernière bande peut passer sous l'axe neutre
                 Select Case Rehologie_Beton
                     'Calcul de la contrainte en fonction de la déformation du béton
                     Case 1

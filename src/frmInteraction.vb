@@ -41,8 +41,8 @@ Public Class frmInteraction
         Dim delt1 As Double
         Dim Coffrage, Rehologie_Beton, Rehologie_Acier As Integer
         Dim Δh, Δεb, Δεs As Double
-        ' Drops the previous curve's data before the new read.
-        ReDim Ni(1, 1) : ReDim Mi(1, 1)
+        ' Drops the previous curve's data and its count before the new read.
+        ReDim Ni(1, 1) : ReDim Mi(1, 1) : ncycle = 0
         Dim end_py, start_py As Double
         Try
             'Etape n°1: lecture des paramètres de calcul
@@ -151,9 +151,8 @@ Public Class frmInteraction
         End Select
         'Classe de béton
         Select Case CbBeton.SelectedIndex
-            ' Only indexes 0 to 8 (C12/15 to C50/60) are mapped; any higher class from the list
-            ' leaves fck and all four strains at zero. The strain limits are the same for every
-            ' mapped class and are absolute values (0.0035 = 3.5 ‰).
+            ' Every class of the list is mapped. The strain limits are those of NF EN 1992-1-1
+            ' Table 3.1, the same up to C50/60, and are absolute values (0.0035 = 3.5 ‰).
             Case 0
                 fck = 12 : εc2 = 0.002 : εcu2 = 0.0035 : εc3 = 0.00175 : εcu3 = 0.0035
             Case 1
@@ -172,6 +171,16 @@ Public Class frmInteraction
                 fck = 45 : εc2 = 0.002 : εcu2 = 0.0035 : εc3 = 0.00175 : εcu3 = 0.0035
             Case 8
                 fck = 50 : εc2 = 0.002 : εcu2 = 0.0035 : εc3 = 0.00175 : εcu3 = 0.0035
+            Case 9
+                fck = 55 : εc2 = 0.0022 : εcu2 = 0.0031 : εc3 = 0.0018 : εcu3 = 0.0031
+            Case 10
+                fck = 60 : εc2 = 0.0023 : εcu2 = 0.0029 : εc3 = 0.0019 : εcu3 = 0.0029
+            Case 11
+                fck = 70 : εc2 = 0.0024 : εcu2 = 0.0027 : εc3 = 0.002 : εcu3 = 0.0027
+            Case 12
+                fck = 80 : εc2 = 0.0025 : εcu2 = 0.0026 : εc3 = 0.0022 : εcu3 = 0.0026
+            Case 13
+                fck = 90 : εc2 = 0.0026 : εcu2 = 0.0026 : εc3 = 0.0023 : εcu3 = 0.0026
         End Select
         'Rhéologie béton
         If RbtnBetonBilineaire.Checked = True Then Rehologie_Beton = 1
@@ -505,7 +514,13 @@ Public Class frmInteraction
         AddHandler Document.PrintPage, AddressOf Impression_Page
         Dim Dialogue As New PrintDialog
         Dialogue.Document = Document
-        If Dialogue.ShowDialog() = DialogResult.OK Then Document.Print()
+        Try
+            If Dialogue.ShowDialog() = DialogResult.OK Then Document.Print()
+        Catch ex As Exception
+            Dim msg As String : msg = "Impossible d'imprimer le diagramme!" & Environment.NewLine & _
+                    "Exception: " & ex.Message & ex.StackTrace
+            MessageBox.Show(msg, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
     End Sub
 
     ''' <summary>

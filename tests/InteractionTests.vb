@@ -47,6 +47,13 @@ Public Class InteractionTests
             Mmax = Math.Max(Mmax, Mi(i, 1))
         Next
         Assert.True(Mmax > 0.05)
+        ' Extrémité tendue : les seuls aciers, -As.fyd = -4 x 2,011 cm² x 434,8 MPa = -0,3497 MN ; le béton
+        ' tendu n'y ajoute rien.
+        Dim Nmin As Double = 0
+        For i = 1 To ncycle
+            Nmin = Math.Min(Nmin, Ni(i, 1))
+        Next
+        Assert.Equal(-0.3497, Nmin, 4)
 
         ' La page imprimée porte la courbe rouge (page dessinée sur une image : aucune imprimante ici).
         Using bmp As New Bitmap(600, 400), g = Graphics.FromImage(bmp)
@@ -66,6 +73,42 @@ Public Class InteractionTests
         Assert.Equal(Ni(ncycle, 1), Ni(ncycle, 2), 6)
         Assert.Equal(-Mi(ncycle \ 2, 1), Mi(ncycle \ 2, 2), 6)
         Assert.True(Ni(ncycle, 1) > 1)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Sub Saisie_erronee_apres_une_courbe_efface_la_courbe()
+        Dim f = Calcul(False)
+        f.Txtbw.Text = ""
+        Using Repondre_Message(DialogResult.OK)
+            f.BtnCalcul.PerformClick()
+        End Using
+        ' Le dessin suivant n'a plus de courbe à tracer et ne lève rien.
+        Using bmp As New Bitmap(f.PbInter.Width, f.PbInter.Height)
+            f.PbInter.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
+            Assert.False(Trace_Rouge(bmp))
+        End Using
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Sub Beton_C60_75_donne_une_courbe_finie()
+        ' C60/75 (εc3 = 1,9 ‰, εcu3 = 2,9 ‰), 30 x 30 et 2 + 2 HA16.
+        Dim f As New frmInteraction
+        f.Show()
+        f.CbBeton.SelectedIndex = 10
+        f.Txtbw.Text = "30"
+        f.DgvHA.Rows.Add("1", "5", "2", "HA 16")
+        f.DgvHA.Rows.Add("2", "25", "2", "HA 16")
+        f.BtnCalcul.PerformClick()
+        Dim ncycle As Integer = Champ(f, "ncycle")
+        Dim Ni(,) As Double = Champ(f, "Ni")
+        Assert.Equal(-0.3497, Ni(1, 1), 4)
+        Assert.True(Ni(ncycle, 1) > 3 And Ni(ncycle, 1) < 6)
+        Using bmp As New Bitmap(f.PbInter.Width, f.PbInter.Height)
+            f.PbInter.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
+            Assert.True(Trace_Rouge(bmp))
+        End Using
         f.Dispose()
     End Sub
 
