@@ -225,6 +225,7 @@ Partial Module Calcul_BA_EC2
             rtf.NewLine()
             rtf.NewLine()
             rtf.WriteEndGroup()
+            Med_Retenu = M0Ed : Titre = "théorie du premier ordre (M0Ed, §6.1(4))"
         Else
 
             If General = True Then
@@ -349,7 +350,7 @@ Partial Module Calcul_BA_EC2
         rtf.NewLine()
         ' The retained moment is the smallest of the methods run. Comparisons are strict, so with
         ' two equal minima no branch applies, Med_Retenu keeps its initial 0 and Titre keeps its
-        ' last text.
+        ' last text. A short column runs none of them and keeps M0Ed, set above.
         If Med_General < Med_Rigidite And Med_General < Med_Courbure Then
             Med_Retenu = Med_General
             Titre = "Méthode générale"
@@ -433,12 +434,13 @@ Partial Module Calcul_BA_EC2
 
         rtf.NewLine()
         ' This finds the first point whose resisting normal force exceeds Nu. Row J and row J-1
-        ' bracket Nu, and J = IJ is read as Nu being beyond the diagram.
+        ' bracket Nu. The search stops at the last row, so J = IJ is read as Nu being at or beyond
+        ' the end of the diagram.
         J = 0
         Do
             J += 1
             If Nu < RMu_Nu_interaction(J, 1) Then Exit Do
-        Loop Until J > IJ
+        Loop Until J = IJ
 
         If J = IJ Then
             rtf.WriteString("L'effort normal est trop important pour être repris par la section du poteau. " &

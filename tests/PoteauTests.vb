@@ -81,6 +81,30 @@ Public Class PoteauTests
     End Sub
 
     <Fact>
+    Sub Poteau_court_verifie_sous_M0Ed()
+        ' L = 1 m : λ = 11,55 < λlim = 20,41, le moment vérifié est M0Ed = 500 + ei.NEd = 500 + 2,5 kN.m,
+        ' bien au-delà de la section.
+        Dim f = Poteau_30x30()
+        f.txtL.Text = "1" : f.TxtMu1x.Text = "500" : f.TxtMu2x.Text = "500"
+        f.BtnCalcul.PerformClick()
+        Assert.Contains("Moment : 0,503 MN.m  établi suivant la théorie du premier ordre", f.RtBox.Text)
+        Assert.Contains("La section du poteau ne satisfait pas les conditions de résistances.", f.RtBox.Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Sub Poteau_effort_normal_hors_diagramme()
+        ' NEd = 3 MN dépasse l'extrémité comprimée du diagramme (1,73 MN).
+        Dim f = Poteau_30x30()
+        f.TxtNu.Text = "3000"
+        Using Repondre_Message(DialogResult.OK)
+            f.BtnCalcul.PerformClick()
+        End Using
+        Assert.Contains("L'effort normal est trop important pour être repris par la section du poteau.", f.RtBox.Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Sub Poteau_sauvegarde_puis_relit_les_memes_valeurs()
         Dim f = Poteau_30x30()
         Dim fichier = Path.Combine(Directory.GetCurrentDirectory(), "data", "poteau.txt")
