@@ -15,9 +15,10 @@ Public Class InteractionTests
         Return GetType(frmInteraction).GetField(nom, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
     End Function
 
-    Private Shared Function Calcul(circulaire As Boolean) As frmInteraction
+    Private Shared Function Calcul(circulaire As Boolean, Optional beton As Integer = 3) As frmInteraction
         Dim f As New frmInteraction
         f.Show()
+        f.CbBeton.SelectedIndex = beton
         If circulaire Then f.RbtnCirculaire.Checked = True : f.TxtNbLit.Text = "1"
         f.Txtbw.Text = "30"
         If circulaire Then
@@ -84,31 +85,26 @@ Public Class InteractionTests
             f.BtnCalcul.PerformClick()
         End Using
         ' Le dessin suivant n'a plus de courbe à tracer et ne lève rien.
-        Using bmp As New Bitmap(f.PbInter.Width, f.PbInter.Height)
-            f.PbInter.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
-            Assert.False(Trace_Rouge(bmp))
-        End Using
+        Assert.False(Courbe_Dessinee(f))
         f.Dispose()
     End Sub
+
+    Private Shared Function Courbe_Dessinee(f As frmInteraction) As Boolean
+        Using bmp As New Bitmap(f.PbInter.Width, f.PbInter.Height)
+            f.PbInter.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
+            Return Trace_Rouge(bmp)
+        End Using
+    End Function
 
     <Fact>
     Sub Beton_C60_75_donne_une_courbe_finie()
         ' C60/75 (εc3 = 1,9 ‰, εcu3 = 2,9 ‰), 30 x 30 et 2 + 2 HA16.
-        Dim f As New frmInteraction
-        f.Show()
-        f.CbBeton.SelectedIndex = 10
-        f.Txtbw.Text = "30"
-        f.DgvHA.Rows.Add("1", "5", "2", "HA 16")
-        f.DgvHA.Rows.Add("2", "25", "2", "HA 16")
-        f.BtnCalcul.PerformClick()
+        Dim f = Calcul(False, 10)
         Dim ncycle As Integer = Champ(f, "ncycle")
         Dim Ni(,) As Double = Champ(f, "Ni")
         Assert.Equal(-0.3497, Ni(1, 1), 4)
         Assert.True(Ni(ncycle, 1) > 3 And Ni(ncycle, 1) < 6)
-        Using bmp As New Bitmap(f.PbInter.Width, f.PbInter.Height)
-            f.PbInter.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
-            Assert.True(Trace_Rouge(bmp))
-        End Using
+        Assert.True(Courbe_Dessinee(f))
         f.Dispose()
     End Sub
 
