@@ -680,7 +680,7 @@ Partial Module Calcul_BA_EC2
                            εt, _
                            σsTemp, _
                            Deformation, _
-                           Mrd / F, _
+                           Bilan(7) / Bilan(6), _
                            nPoint, _
                            r_1, _
                            ei)
