@@ -59,7 +59,7 @@ Partial Module Calcul_BA_EC2
                             If εsi < εs1 Then
                                 σs = Es * εsi
                             ElseIf εsi > 0.9 * εuk Then
-                                σs = fyd
+                                σs = fyd + fyd * (ksteel - 1) * (0.9 * εuk - εs1) / (εuk - εs1)
                             Else
                                 σs = fyd + fyd * (ksteel - 1) * (εsi - εs1) / (εuk - εs1)
                             End If
@@ -82,7 +82,7 @@ Partial Module Calcul_BA_EC2
                             If εsi < εs1 Then
                                 σs = Es * εsi
                             ElseIf εsi > 0.9 * εuk Then
-                                σs = fyd
+                                σs = fyd + fyd * (ksteel - 1) * (0.9 * εuk - εs1) / (εuk - εs1)
                             Else
                                 σs = fyd + fyd * (ksteel - 1) * (εsi - εs1) / (εuk - εs1)
                             End If
@@ -222,7 +222,9 @@ Partial Module Calcul_BA_EC2
         x = etot(1) + rMax * (l0 / Math.PI) ^ 2
         'Trace de x et y maximaux
         g.DrawLine(RedPen, i, CSng(j - stpy * etot(1)), CSng(i + stpx * rMax), CSng(j - stpy * x))
-        g.DrawLine(New Pen(Color.Brown), i - 5, CSng(j - stpy * etot(2)), CSng(i + stpx * rMax), CSng(j - stpy * etot(2)))
+        Using BrownPen As New Pen(Color.Brown)
+            g.DrawLine(BrownPen, i - 5, CSng(j - stpy * etot(2)), CSng(i + stpx * rMax), CSng(j - stpy * etot(2)))
+        End Using
         'Courbe Y-X
         For k = 1 To nPoint - 1
             g.DrawLine(GreenPen, CSng(i + stpx * r_1(k)), CSng(j - stpy * ei(k)), CSng(i + stpx * r_1(k + 1)), CSng(j - stpy * ei(k + 1)))
@@ -372,6 +374,10 @@ Partial Module Calcul_BA_EC2
         textString = yα0.ToString("#0.000")
         ar = g.MeasureString(textString, FontNumbers)
         g.DrawString(textString, FontNumbers, Brushes.Brown, CSng(i + 2), CSng(j - stpy * yα0 - ar.Height))
+
+        BluePen.Dispose() : BlueTick.Dispose() : RedPen.Dispose() : GreenPen.Dispose()
+        lightBluePen.Dispose() : tickBluePen.Dispose() : LightSkyBrush.Dispose()
+        myFont.Dispose() : FontNumbers.Dispose() : myTitleFont.Dispose()
 
     End Sub
 
