@@ -25,7 +25,8 @@ Partial Module Calcul_BA_EC2
         Dim εukA As Double
         Dim εukB As Double
         Dim εukC As Double
-        Dim nb_bhHA As Integer
+        Dim As_HA As Double
+        Dim compo_HA As String = String.Empty
         Dim k1 As Integer
         Dim η As Double
 
@@ -46,6 +47,7 @@ Partial Module Calcul_BA_EC2
         Catch ex As Exception
             MessageBox.Show("Erreur lors de la lecture du fichier de configuration:  " + Environment.NewLine + ex.Message + Environment.NewLine + ex.StackTrace, _
                                "Module Poteau_Ecriture_Entree_Donnees", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            Verif = False
             Exit Sub
         End Try
 
@@ -134,17 +136,20 @@ Partial Module Calcul_BA_EC2
             fyd = fyk / γs  ' EC2-1-1 §3.2.7(3)P
             .WriteString(" - fyd :" + fyd.ToString("#0.0") + " MPa.")
             .NewLine()
-            nb_bhHA = 0
-            ' The arrays are read from index 1, so element 0 is ignored. The total counts bars
-            ' over all entries of nbHA.
+            ' The arrays are read from index 1, so element 0 is ignored. Each entry of nbHA with
+            ' bars adds its group to the composition.
             For k1 = 1 To UBound(nbHA)
-                nb_bhHA = nb_bhHA + nbHA(k1)
+                As_HA = As_HA + (nbHA(k1) * 10000 * Math.PI * (ØHA(k1) ^ 2)) / 4
+                If nbHA(k1) > 0 Then
+                    If compo_HA <> String.Empty Then compo_HA = compo_HA + " + "
+                    compo_HA = compo_HA + nbHA(k1).ToString + " barres HA" + (ØHA(k1) * 1000).ToString("#")
+                End If
             Next
-            ' Every bar is taken at the diameter ØHA(1), given in metres. The factor 10000 turns
+            ' Each group of bars is taken at its own diameter ØHA(k1), given in metres. The factor 10000 turns
             ' m² into cm². For example, 4 bars with Ø = 0.016 give 4 × 10000 × π × 0.016² / 4 =
             ' 8.04 cm².
-            .WriteString(" - Composition armatures: " + nb_bhHA.ToString + " barres HA" + (ØHA(1) * 1000).ToString("#") + " soit As = " + _
-                         ((nb_bhHA * 10000 * Math.PI * (ØHA(1) ^ 2)) / 4).ToString("#0.00") + " cm².")
+            .WriteString(" - Composition armatures: " + compo_HA + " soit As = " + _
+                         As_HA.ToString("#0.00") + " cm².")
             .NewLine()
             ' dHA is in metres, and the factor 1000 prints it in mm.
             .WriteString(" - Cdg/parement: " + (dHA(1) * 1000).ToString("#") + " mm")

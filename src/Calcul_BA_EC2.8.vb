@@ -76,6 +76,7 @@ Partial Module Calcul_BA_EC2
         ' from this call.
         Poteau_Ecriture_Entree_Donnees(fck, fyk, Classe, dHA, nbHA, ØHA, Coffrage, h, bw, Lx, Ly, TypeEffort, Nu, Mu1x, Mu2x,
                                        Nsqp, Msqp1x, Msqp2x, C0x, γc, γs, εud, d2, Editeur, msgResult, rtf, Drapeau_Aucun)
+        If Not Drapeau_Aucun Then Exit Sub
         If fck > 50 Then
             ' For example, fck = 70 gives alpha = 0.9.
             alpha = 1.0# - (fck - 50) / 200.0#
