@@ -159,6 +159,7 @@ Partial Module Calcul_BA_EC2
         Dim Δzlat As Double
 
         Dim ζ_δ As Double
+        Dim l_droit As Double
 
         ' Corners are rotated with y' = y·cos - z·sin and z' = y·sin + z·cos; each pair is one
         ' corner of the rectangle centred on the origin.
@@ -200,9 +201,14 @@ Partial Module Calcul_BA_EC2
 
         ' The sum equals -b·cos(Angle), so this branch runs when Angle is about ±90°. The turned
         ' section is then an upright rectangle of width h, and every strip gets width h without
-        ' the edge lines.
+        ' the edge lines. The difference z_gd - z_dd equals -b·sin(Angle), so the next branch runs
+        ' when Angle is about 0° or 180°, and every strip gets width b.
         If System.Math.Abs(y_gd + y_gp) < 0.0001 Then
             a_g = 0
+            l_droit = h
+        ElseIf System.Math.Abs(z_gd - z_dd) < 0.0001 Then
+            a_g = 0
+            l_droit = b
         Else
             'Coefficients des droites gauche, droite, inférieure et supérieure
             a_g = (z_gd - z_gp) / (y_gd - y_gp)
@@ -232,8 +238,8 @@ Partial Module Calcul_BA_EC2
         Do
             Nb = Nb + 1
             If a_g = 0 Then
-                A_d_an2 = h
-                A_d_an1 = h
+                A_d_an2 = l_droit
+                A_d_an1 = l_droit
             Else
                 ' Above the corner level the strip is bounded by the top edge, below it by the
                 ' side edge; the left end makes the same choice.
@@ -621,8 +627,16 @@ Partial Module Calcul_BA_EC2
 
         Loop While εbc >= εc2_ou_εc3
 
-        ReDim Preserve Ni(2 * ncycle, 1)
-        ReDim Preserve Mi(2 * ncycle, 1)
+        Dim Ni_old(,) As Double = Ni
+        Dim Mi_old(,) As Double = Mi
+        ReDim Ni(2 * ncycle, 1)
+        ReDim Mi(2 * ncycle, 1)
+        For IT = 0 To ncycle
+            Ni(IT, 0) = Ni_old(IT, 0)
+            Ni(IT, 1) = Ni_old(IT, 1)
+            Mi(IT, 0) = Mi_old(IT, 0)
+            Mi(IT, 1) = Mi_old(IT, 1)
+        Next IT
 
         Dim J As Integer
 
