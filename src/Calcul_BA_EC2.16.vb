@@ -181,17 +181,17 @@ Partial Module Calcul_BA_EC2
         'Affichage des quadrillages : vertical
         '-------------------------------------
         agrandissement = False
-        ' npas is halved while npas * Nmax is above 50 and doubled while it is below 5. For
-        ' example, Nmax = 8 gives 80, which halves to 5 and then 40. The loop settles only for a
-        ' positive Nmax.
+        ' npas is halved, down to 1, while npas * Nmax is above 50 and, for a positive Nmax,
+        ' doubled while it is below 5. For example, Nmax = 8 gives 80, which halves to 5 and
+        ' then 40.
         npas = 10
         Do
             agrandissement = True
-            If npas * Nmax > 50 Then
+            If npas > 1 AndAlso npas * Nmax > 50 Then
                 npas = CInt(Fix(npas / 2))
                 agrandissement = False
             End If
-            If npas * Nmax < 5 Then
+            If Nmax > 0 AndAlso npas * Nmax < 5 Then
                 npas = npas * 2
                 agrandissement = False
             End If
@@ -199,21 +199,21 @@ Partial Module Calcul_BA_EC2
 
         'Partie positive
         For i = 1 To CInt(npas * Nmax) + 1
-            ' Light lines fall every 0.1 MN, since the spacing is Z / 10. npas sets only how many
-            ' are drawn, which is npas * Nmax + 1.
-            g.DrawLine(stylo_bleu_ciel_fin, lf + Z * i / 10, 10, lf + Z * i / 10, longueur - 10)
+            ' Light lines fall every 1 / npas MN, since the spacing is Z / npas, so the
+            ' npas * Nmax + 1 lines drawn span the positive range.
+            g.DrawLine(stylo_bleu_ciel_fin, lf + Z * i / npas, 10, lf + Z * i / npas, longueur - 10)
             ' i / 5 equals CInt(i / 5) only when i is a multiple of 5. This gives a thick line
-            ' every 0.5 MN here.
+            ' every 5 / npas MN here.
             If i / 5 = CInt(i / 5) Then
-                g.DrawLine(stylo_bleu_ciel_epais, lf + Z * i / 10, 10, lf + Z * i / 10, longueur - 10)
+                g.DrawLine(stylo_bleu_ciel_epais, lf + Z * i / npas, 10, lf + Z * i / npas, longueur - 10)
             End If
         Next
 
         'Partie négative
         For i = 1 To CInt(npas * Abs(Nmin)) + 1
-            g.DrawLine(stylo_bleu_ciel_fin, lf - Z * i / 10, 10, lf - Z * i / 10, longueur - 10)
+            g.DrawLine(stylo_bleu_ciel_fin, lf - Z * i / npas, 10, lf - Z * i / npas, longueur - 10)
             If i / 5 = CInt(i / 5) Then
-                g.DrawLine(stylo_bleu_ciel_epais, lf - Z * i / 10, 10, lf - Z * i / 10, longueur - 10)
+                g.DrawLine(stylo_bleu_ciel_epais, lf - Z * i / npas, 10, lf - Z * i / npas, longueur - 10)
             End If
         Next
 
@@ -221,26 +221,22 @@ Partial Module Calcul_BA_EC2
         '---------------------------------------
         agrandissement = False
 
-        ' Black lines and labels at every Z pixels, that is every 1 MN. The size of Nmax picks the
-        ' label format. A value below 0.01 matches no case, so no labels are drawn.
+        ' Black lines and labels are drawn at a step and in a format picked by the size of Nmax.
+        ' A value below 0.01 matches no case, so no labels are drawn.
         Select Case Nmax
             Case Is >= 10
                 For i = 1 To CInt(Nmax / 10)
-                    g.DrawLine(stylo_noir_fin, lf + Z * i, 10, lf + Z * i, longueur - 10)
-                    g.DrawString(CStr(i), police, Brushes.Black, lf + Z * i, vf + 5)
+                    g.DrawLine(stylo_noir_fin, lf + Z * 10 * i, 10, lf + Z * 10 * i, longueur - 10)
+                    g.DrawString(CStr(10 * i), police, Brushes.Black, lf + Z * 10 * i, vf + 5)
                 Next
                 For i = 1 To CInt(Abs(Nmin) / 10)
-                    g.DrawLine(stylo_noir_fin, lf - Z * i, 10, lf - Z * i, longueur - 10)
-                    g.DrawString(CStr(i * -1), police, Brushes.Black, lf - Z * i, vf + 5)
+                    g.DrawLine(stylo_noir_fin, lf - Z * 10 * i, 10, lf - Z * 10 * i, longueur - 10)
+                    g.DrawString(CStr(i * -10), police, Brushes.Black, lf - Z * 10 * i, vf + 5)
                 Next
             Case Is >= 1
                 For i = 1 To CInt(Nmax)
                     g.DrawLine(stylo_noir_fin, lf + Z * i, 10, lf + Z * i, longueur - 10)
-                    If Not npas = 10 Then
-                        x = 2 * i
-                    Else
-                        x = i
-                    End If
+                    x = i
                     g.DrawString(CStr(x.ToString("#")), police, Brushes.Black, lf + Z * i, vf + 5)
                 Next
                 For i = 1 To CInt(Abs(Nmin))
@@ -254,41 +250,25 @@ Partial Module Calcul_BA_EC2
                 Next
             Case Is >= 0.1
                 For i = 1 To CInt(10 * Nmax)
-                    g.DrawLine(stylo_noir_fin, lf + Z * i, 10, lf + Z * i, longueur - 10)
-                    If Not npas = 10 Then
-                        x = (2 * i) / 10
-                    Else
-                        x = (i) / 10
-                    End If
-                    g.DrawString(x.ToString("0.0"), police, Brushes.Black, lf + Z * i, vf + 5)
+                    g.DrawLine(stylo_noir_fin, lf + Z * i / 10, 10, lf + Z * i / 10, longueur - 10)
+                    x = i / 10
+                    g.DrawString(x.ToString("0.0"), police, Brushes.Black, lf + Z * x, vf + 5)
                 Next
                 For i = 1 To CInt(10 * Abs(Nmin))
-                    g.DrawLine(stylo_noir_fin, lf - Z * i, 10, lf - Z * i, longueur - 10)
-                    If Not npas = 10 Then
-                        x = (2 * i) / 10
-                    Else
-                        x = (i) / 10
-                    End If
-                    g.DrawString((x * -1).ToString("0.0"), police, Brushes.Black, lf - Z * i, vf + 5)
+                    x = i / 10
+                    g.DrawLine(stylo_noir_fin, lf - Z * x, 10, lf - Z * x, longueur - 10)
+                    g.DrawString((x * -1).ToString("0.0"), police, Brushes.Black, lf - Z * x, vf + 5)
                 Next
             Case Is >= 0.01
-                For i = 1 To CInt(10 * Nmax)
-                    g.DrawLine(stylo_noir_fin, lf + Z * i, 10, lf + Z * i, longueur - 10)
-                    If Not npas = 10 Then
-                        x = (2 * i) / 100
-                    Else
-                        x = (i) / 100
-                    End If
-                    g.DrawString(x.ToString("0.00"), police, Brushes.Black, lf + Z * i, vf + 5)
+                For i = 1 To CInt(100 * Nmax)
+                    g.DrawLine(stylo_noir_fin, lf + Z * i / 100, 10, lf + Z * i / 100, longueur - 10)
+                    x = i / 100
+                    g.DrawString(x.ToString("0.00"), police, Brushes.Black, lf + Z * x, vf + 5)
                 Next
-                For i = 1 To CInt(10 * Abs(Nmin))
-                    g.DrawLine(stylo_noir_fin, lf - Z * i, 10, lf - Z * i, longueur - 10)
-                    If Not npas = 10 Then
-                        x = (2 * i) / 100
-                    Else
-                        x = i / 100
-                    End If
-                    g.DrawString((x * -1).ToString("0.0"), police, Brushes.Black, lf - Z * i, vf + 5)
+                For i = 1 To CInt(100 * Abs(Nmin))
+                    x = i / 100
+                    g.DrawLine(stylo_noir_fin, lf - Z * x, 10, lf - Z * x, longueur - 10)
+                    g.DrawString((x * -1).ToString("0.00"), police, Brushes.Black, lf - Z * x, vf + 5)
                 Next
         End Select
 
@@ -414,6 +394,16 @@ Partial Module Calcul_BA_EC2
         txt = Mmin.ToString("#0.000")
         tf = g.MeasureString(txt, police_gras)
         g.DrawString(txt, police_gras, Brushes.Red, lf + tf.Width + 2, vf - Y * Mmin)
+
+        stylo_noir_fin.Dispose()
+        stylo_noir_epais.Dispose()
+        stylo_rouge_fin.Dispose()
+        stylo_bleu_ciel_fin.Dispose()
+        stylo_bleu_ciel_epais.Dispose()
+        Remplissage_bleu_ciel.Dispose()
+        police.Dispose()
+        police_gras.Dispose()
+        police_titre.Dispose()
 
         Exit Sub
 
