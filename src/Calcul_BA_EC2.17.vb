@@ -152,9 +152,10 @@ Partial Module Calcul_BA_EC2
         Next i
 
         ' Opposite signs mean the range crosses zero, so the span is the sum of the magnitudes;
-        ' otherwise it is their difference. For example, a max of 2 and a min of -1 give a span of
+        ' otherwise it is their difference, or their sum when the two are equal. For example, a
+        ' max of 2 and a min of -1 give a span of
         ' 3, and with hauteur 330 that is 300 / 3 = 100 px per MN.m.
-        If (Mx2_min * Mx2_max) < 0.0 Then
+        If (Mx2_min * Mx2_max) < 0.0 Or Mx2_max = Mx2_min Then
             pasy_axe = (hauteur - 30) / Math.Abs(Math.Abs(Mx2_max) + Math.Abs(Mx2_min))
             pas_axe = (rayon - 40) / Math.Abs(Math.Abs(Mx2_max) + Math.Abs(Mx2_min))
         Else
@@ -194,17 +195,18 @@ Partial Module Calcul_BA_EC2
 
         'axe mx negatif
         boolMultiple = False
-        ' The loop ends only when nombre_decades * My_max lies between 5 and 50. Halving truncates
-        ' (10, 5, 2, 1, 0), and doubling is exact. For example, with My_max 0.3 the count goes
+        ' The loop ends when nombre_decades * My_max lies between 5 and 50, or when the count can
+        ' no longer move toward that range. Halving truncates
+        ' (10, 5, 2, 1) and stops at 1, and doubling is exact. For example, with My_max 0.3 the count goes
         ' from 10 to 20 and stops at a product of 6.
         nombre_decades = 10
         While boolMultiple = False
             boolMultiple = True
-            If nombre_decades * My_max > 50 Then
+            If nombre_decades * My_max > 50 AndAlso nombre_decades > 1 Then
                 nombre_decades = CInt(Math.Truncate(nombre_decades / 2))
                 boolMultiple = False
             End If
-            If nombre_decades * My_max < 5 Then
+            If nombre_decades * My_max < 5 AndAlso My_max > 0 Then
                 nombre_decades = 2 * nombre_decades
                 boolMultiple = False
             End If
@@ -253,7 +255,7 @@ Partial Module Calcul_BA_EC2
                     If nombre_decades = 10 Then
                         mval = indice3
                     Else
-                        mval = 2 * indice3
+                        mval = indice3
                     End If
                     ' The "#" format prints nothing for 0. mval is never 0 here because indice3
                     ' starts at 1.
@@ -276,7 +278,7 @@ Partial Module Calcul_BA_EC2
                 nombre_decades = CInt(100 * My_max) + 1
                 For indice3 = 1 To nombre_decades
                     g.DrawLine(Pen_Light_Blue, CSng(origin_x + pasy_axe * indice3 / 100), CSng(10), CSng(origin_x + pasy_axe * indice3 / 100), CSng(hauteur - 10))
-                    If indice3 / 5 = CInt(indice3 / 5) Then g.DrawLine(penBleu, CSng(origin_x + pasy_axe * indice3 / 10), CSng(10), CSng(origin_x + pasy_axe * indice3 / 10), CSng(hauteur - 10))
+                    If indice3 / 5 = CInt(indice3 / 5) Then g.DrawLine(penBleu, CSng(origin_x + pasy_axe * indice3 / 100), CSng(10), CSng(origin_x + pasy_axe * indice3 / 100), CSng(hauteur - 10))
                 Next indice3
                 'axe negatif
                 multi = CInt(100 * Math.Abs(My_min)) + 1
@@ -288,46 +290,46 @@ Partial Module Calcul_BA_EC2
                 'axe positif
                 nombre_decades = CInt(10 * My_max) + 1
                 For indice3 = 1 To nombre_decades
-                    g.DrawLine(pen, CSng(origin_x + pasy_axe * indice3), CSng(10), CSng(origin_x + pasy_axe * indice3), CSng(hauteur - 10))
+                    g.DrawLine(pen, CSng(origin_x + pasy_axe * indice3 / 10), CSng(10), CSng(origin_x + pasy_axe * indice3 / 10), CSng(hauteur - 10))
                     Mtext = (indice3 / 10).ToString("#0.0")
                     SF = g.MeasureString(Mtext, Font_Text)
                     ' In this branch the labels sit above the horizontal axis, raised by their
                     ' measured height, rather than 5 px below it.
-                    g.DrawString(Mtext, Font_Text, Brushes.Black, CSng(origin_x + pasy_axe * indice3), CSng(origin_y - SF.Height))
+                    g.DrawString(Mtext, Font_Text, Brushes.Black, CSng(origin_x + pasy_axe * indice3 / 10), CSng(origin_y - SF.Height))
                 Next indice3
 
                 'axe negatif
                 multi = CInt(10 * Math.Abs(My_min)) + 1
                 For indice5 = 1 To multi
-                    g.DrawLine(pen, CSng(origin_x - pasy_axe * indice5), CSng(10), CSng(origin_x - pasy_axe * indice5), CSng(hauteur - 10))
+                    g.DrawLine(pen, CSng(origin_x - pasy_axe * indice5 / 10), CSng(10), CSng(origin_x - pasy_axe * indice5 / 10), CSng(hauteur - 10))
                     Mtext = (-1 * indice5 / 10).ToString("#0.0")
                     SF = g.MeasureString(Mtext, Font_Text)
-                    g.DrawString(Mtext, Font_Text, Brushes.Black, CSng(origin_x - pasy_axe * indice5), CSng(origin_y - SF.Height))
+                    g.DrawString(Mtext, Font_Text, Brushes.Black, CSng(origin_x - pasy_axe * indice5 / 10), CSng(origin_y - SF.Height))
                 Next indice5
 
             Case Else
                 'axe positif
                 val = CInt(10 * My_max)
                 For indice3 = 1 To val
-                    g.DrawLine(pen, CSng(origin_x + pasy_axe * indice3), CSng(10), CSng(origin_x + pasy_axe * indice3), CSng(hauteur - 10))
                     If nombre_decades = 10 Then
                         mval = indice3 / 100
                     Else
                         mval = 2 * indice3 / 100
                     End If
-                    g.DrawString(mval.ToString("0.00"), Font_Text, Brushes.Black, CSng(origin_x + pasy_axe * indice3), CSng(origin_y + 5))
+                    g.DrawLine(pen, CSng(origin_x + pasy_axe * mval), CSng(10), CSng(origin_x + pasy_axe * mval), CSng(hauteur - 10))
+                    g.DrawString(mval.ToString("0.00"), Font_Text, Brushes.Black, CSng(origin_x + pasy_axe * mval), CSng(origin_y + 5))
                 Next indice3
 
                 'axe negatif
                 multi = CInt(10 * Math.Abs(My_min))
                 For indice5 = 1 To multi
-                    g.DrawLine(pen, CSng(origin_x - pasy_axe * indice5), CSng(10), CSng(origin_x - pasy_axe * indice5), CSng(hauteur - 10))
                     If nombre_decades = 10 Then
                         mval = indice5 / 100
                     Else
                         mval = 2 * indice5 / 100
                     End If
-                    g.DrawString((mval * -1).ToString("0.0"), Font_Text, Brushes.Black, CSng(origin_x - pasy_axe * indice5), CSng(origin_y + 5))
+                    g.DrawLine(pen, CSng(origin_x - pasy_axe * mval), CSng(10), CSng(origin_x - pasy_axe * mval), CSng(hauteur - 10))
+                    g.DrawString((mval * -1).ToString("0.00"), Font_Text, Brushes.Black, CSng(origin_x - pasy_axe * mval), CSng(origin_y + 5))
                 Next indice5
 
         End Select
@@ -466,6 +468,18 @@ Partial Module Calcul_BA_EC2
         Mtext = My2_min.ToString("#0.000")
         SF = g.MeasureString(Mtext, Font_Bold)
         g.DrawString(Mtext, Font_Bold, Brushes.Red, CSng(origin_x + SF.Width + 2), CSng(origin_y - pasy_axe * My2_min))
+
+        pen.Dispose()
+        penEpais.Dispose()
+        penRouge.Dispose()
+        penBleu.Dispose()
+        penVert.Dispose()
+        penBrown.Dispose()
+        Pen_Light_Blue.Dispose()
+        SolidBrush1.Dispose()
+        Font_Text.Dispose()
+        Font_Bold.Dispose()
+        Font_Bold_10.Dispose()
 
 
     End Sub
