@@ -389,7 +389,7 @@ Partial Module Calcul_BA_EC2
             rtf.EndCell()
             rtf.DeclareCell(6100, -16777216, 0, 10, 10, 10, 10)
             rtf.BeginCell(True)
-            rtf.WriteString("< 0.8.fyk = " & (0.8 * fyk).ToString("#0.0") & "MPa  -> OK")
+            rtf.WriteString(If(σsSup < 0.8 * fyk, "< 0.8.fyk = " & (0.8 * fyk).ToString("#0.0") & "MPa  -> OK", "> 0.8.fyk = " & (0.8 * fyk).ToString("#0.0") & "MPa  -> Non satisfaisant"))
             rtf.EndCell()
             rtf.EndRow()
         Else
@@ -421,7 +421,7 @@ Partial Module Calcul_BA_EC2
         rtf.DeclareCell(6100, -16777216, 0, 10, 10, 10, 10)
         rtf.BeginCell(True)
         ' With fyk = 500 MPa the limit prints as 400.0.
-        rtf.WriteString("< 0.8.fyk = " & (0.8 * fyk).ToString("#0.0") & "MPa  -> OK")
+        rtf.WriteString(If(σsInf < 0.8 * fyk, "< 0.8.fyk = " & (0.8 * fyk).ToString("#0.0") & "MPa  -> OK", "> 0.8.fyk = " & (0.8 * fyk).ToString("#0.0") & "MPa  -> Non satisfaisant"))
         rtf.EndCell()
         rtf.EndRow()
 
