@@ -256,6 +256,7 @@ Partial Module Calcul_BA_EC2
             writer.NewLine()
 
             Calcul_Flexion_Simple_ELU_Te(fck, γc, fyd, bw, h, bT, hT, Csup, Cinf, Es, Classe, Mu, Ms, Ainf, AinfComp, Asup, writer)
+            If Ainf = 0 Then Return
 
         End If
 
@@ -353,7 +354,7 @@ Partial Module Calcul_BA_EC2
             ' For fck 70: η = 1 − 20/200 = 0.9 and λ = 0.8 − 20/400 = 0.75.
             lamda = 0.8 - (fck - 50) / 400
             ' Above 50, only 55, 60, 70, 80 and 90 are accepted. Any other grade returns with Ainf
-            ' and Asup still 0, and the caller still writes the report.
+            ' and Asup still 0, and the caller then writes no report.
             Select Case fck
                 Case 55
                     εcu2 = 3.1
@@ -502,6 +503,7 @@ Partial Module Calcul_BA_EC2
                 Zu = Zc * (1 - lamda * α / 2)
                 Ainf = MuCalcul / (Zu * σud)
                 σs = σud
+                εi = εyds
                 hi = εyds * α / (1 - α)
                 If hi < ε2 Then
                     σsi = ηfck * fcd * hi / ε2
@@ -514,9 +516,10 @@ Partial Module Calcul_BA_EC2
                 α = (1 - (1 - 2 * Ku) ^ 0.5) / lamda
                 Zu = Zc * (1 - lamda * α / 2)
                 εi = εcu2 * (1 - α) / α
+                hi = εcu2
 
                 ' A steel strain below yield means compression steel would be needed. The run
-                ' stops with Ainf still 0, and the caller still writes the report.
+                ' stops with Ainf still 0, and the caller then writes no report.
                 If εi < εyd Then
                     MessageBox.Show("Calcul arrêté." + Environment.NewLine + "Nécessité d'acier comprimé dans la table de compression - Poutre mal dimensionnée",
              "Module Calcul_Flexion_Simple_ELU_Te", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -536,7 +539,7 @@ Partial Module Calcul_BA_EC2
             ' This adds the steel that balances the overhang compression force (bT − b)·hT·η·fcd,
             ' at the steel stress σs of whichever branch was taken.
             Ainf = Ainf + (bT - b) * hT * ηfck * fcd / σs
-            Tableau_Flexion_Simple_ELU(Zc, Ku, ry, α, Zu, Ainf, AinfC, Asup, εcu2, εi, εyd, εyds, fyd, σsIncl, ηfck * fcd, rtf, 0, 0, 0, 0)
+            Tableau_Flexion_Simple_ELU(Zc, Ku, ry, α, Zu, Ainf, AinfC, Asup, hi, εi, εyd, εyds, fyd, σs, ηfck * fcd, rtf, 0, 0, 0, 0)
         End If
 
         rtf.WriteStartGroup()
