@@ -536,12 +536,12 @@ Partial Module Calcul_BA_EC2
                 End If
 
                 ' The test is relative. With Nu = 1 MN and TauxErreur = 0.0001, a Ned within 0.1
-                ' kN is accepted. With Nu = 0 the ratio is infinite or NaN and never passes, so
-                ' the loop ends only through the xu guard or the 1000-pass limit.
-                If Math.Abs((Ned - Nu) / Nu) < TauxErreur Then
+                ' kN is accepted. With Nu = 0 the error is taken relative to the concrete section
+                ' resistance b·h·σc instead.
+                If Math.Abs((Ned - Nu) / If(Nu <> 0, Nu, b * h * σc)) < TauxErreur Then
 
                     'la valeur Ned est correcte pour cette section d'acier, on sort de la boucle
-                    ErreurRetenue = Math.Abs((Ned - Nu) / Nu)
+                    ErreurRetenue = Math.Abs((Ned - Nu) / If(Nu <> 0, Nu, b * h * σc))
                     ' The converged xu, error, strains and stresses are kept for the result table.
                     ' AinfC mirrors Ainf because both layers are equal.
                     NedRetenu = Ned
@@ -653,10 +653,10 @@ Partial Module Calcul_BA_EC2
                     Flex_Comp_Incline_As2Tendu(εcu2, εud, h, g, xu, fyd, Es, λ, b, σc, k, εud, MedA, Ned, A, εs1, σs1, εs2, σs2)
                 End If
 
-                If Math.Abs((Ned - Nu) / Nu) < TauxErreur Then
+                If Math.Abs((Ned - Nu) / If(Nu <> 0, Nu, b * h * σc)) < TauxErreur Then
 
                     'la valeur Ned est correcte pour cette section d'acier, on sort de la boucle
-                    ErreurRetenue = Math.Abs((Ned - Nu) / Nu)
+                    ErreurRetenue = Math.Abs((Ned - Nu) / If(Nu <> 0, Nu, b * h * σc))
                     NedRetenu = Ned
                     xuRetenu = xu
                     Ainf = A
