@@ -445,9 +445,10 @@ Partial Module Calcul_BA_EC2
         ' for the steel, gives Ic = 3.74 MN.m².
         Ic = EcdI + EsIs                            '- Rigidité de flexion totale - eq. 5.35 - §5.8.8.3(3)
         ' Verif_OK is always True here, so the second case matches Isole = True, and only then is
-        ' βm set; C0x = 8 gives βm = 1.234. When Isole is False, βm stays 0 and Med equals M0ed.
+        ' βm set; C0x = 8 gives βm = 1.234. When Isole is False, βm is taken as 1.
         Select Case Isole
             Case False
+                βm = 1
             Case Verif_OK
                 βm = Math.PI ^ 2 / C0x
         End Select
