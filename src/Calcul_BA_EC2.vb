@@ -300,7 +300,7 @@ Partial Module Calcul_BA_EC2
                     rtfWriter.WriteEndGroup()
 
                     'Ecriture dans le tabbleau note de calcul
-                    Call Tableau_Flexion_Simple_ELS(fck, fyk, Asup_ELS, Xg, σst, σc, σsInf, σsSup, rtfWriter)
+                    Call Tableau_Flexion_Simple_ELS(fck, fyk, Asup, Xg, σst, σc, σsInf, σsSup, rtfWriter)
                 End If
             End If
         End If
@@ -452,7 +452,7 @@ Partial Module Calcul_BA_EC2
         Else
             'il faut positionner des aciers comprimés
 
-            alpha = (1 - (1 - 2 * mur) ^ 0.5) / Beta_f
+            alpha = (1 - Math.Max(0, 1 - 2 * mur) ^ 0.5) / Beta_f
             Z_ui = ecart_h_d * (1 - Beta_f * alpha / 2)
             ' Unlike the branch above, this uses fyd rather than the inclined-branch stress.
             Ainf = Mu / (Z_ui * fyd)
@@ -498,7 +498,7 @@ Partial Module Calcul_BA_EC2
                 Ainf = (b * ecart_h_d * Beta_f * alpha * alp_f * Fcd + Asup * Sig_u) / Sig_inf
 
                 Call Tableau_Flexion_Simple_ELU(ecart_h_d, mur, mur_ui, alpha, Z_ui, Ainf, AinfC, Asup, Epsi_cu1, Epsi_s2, epsilon_e, Epsilon_ud, fyd, _
-                                                Sig_s, alp_f * Fcd, rtf, _
+                                                Sig_inf, alp_f * Fcd, rtf, _
                                                 0, Epsi_sup, Sig_u, 0)
             Else
 
