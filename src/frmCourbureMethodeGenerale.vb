@@ -5,6 +5,9 @@ Imports System.IO
 ''' </summary>
 Public Class frmCourbureMethodeGenerale
 
+    ' Set once a read error has been shown, so that later repaints do not show it again.
+    Private erreurAffichee As Boolean = False
+
     ''' <summary>
     ''' The file is read again on every paint, so each repaint or resize reflects its current
     ''' content.
@@ -26,8 +29,12 @@ Public Class frmCourbureMethodeGenerale
             Call Lecture_Fichier_Courbure(nomfichier, l0, nPoint, Courbures, etot, eig, Verif)
             ' Verif False means the read error has already been shown, so nothing is drawn.
             If Not Verif Then Exit Sub
+            erreurAffichee = False
         Catch ex As Exception
-            MessageBox.Show("Erreur lors de la lecture du fichier de configuration:  " & Environment.NewLine & ex.Message & Environment.NewLine & ex.StackTrace, "Module Interaction_BA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            If Not erreurAffichee Then
+                erreurAffichee = True
+                MessageBox.Show("Erreur lors de la lecture du fichier de configuration:  " & Environment.NewLine & ex.Message & Environment.NewLine & ex.StackTrace, "Module Interaction_BA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            End If
             Exit Sub
         End Try
 
@@ -98,7 +105,10 @@ Public Class frmCourbureMethodeGenerale
             Next
 
         Catch ex As Exception
-            MessageBox.Show("Erreur lors de la lecture du fichier de configuration: " & Environment.NewLine & ex.Message & Environment.NewLine & ex.StackTrace, "Module lecture fichier configuration", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            If Not erreurAffichee Then
+                erreurAffichee = True
+                MessageBox.Show("Erreur lors de la lecture du fichier de configuration: " & Environment.NewLine & ex.Message & Environment.NewLine & ex.StackTrace, "Module lecture fichier configuration", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            End If
             Verif = False
         Finally
             TabC = Nothing
