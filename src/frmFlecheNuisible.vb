@@ -89,6 +89,8 @@ Public Class frmFlecheNuisible
                 fck = 80 : fctm = 4.8 : Ecm = 42000.0
             Case 13
                 fck = 90 : fctm = 5.0 : Ecm = 44000.0
+            Case Else
+                Verif = False
         End Select
         ' Récupération de la valeur de la largeure (donnée en m)
         If gestionderreur(txtb) = True Then
