@@ -24,7 +24,7 @@ Public Class frmInteraction
     ''' <summary>
     ''' Factor applied to the integer degree angles before Math.Cos and Math.Sin.
     ''' </summary>
-    Private pi180 As Double = 0.01745392
+    Private pi180 As Double = Math.PI / 180
 
     Private Sub BtnCalcul_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCalcul.Click
         Dim Verif_ok As Boolean = True
@@ -103,7 +103,7 @@ Public Class frmInteraction
 
             'Vérification de cohérence
             Verification_coherence(Coffrage, b, h, Δh, Verif_ok)
-            If Verif_ok = False Then Exit Sub
+            If Verif_ok = False Then ncycle = 0 : Exit Sub
 
             'Calcul des courbes d'interaction
             Calcul_BA_EC2.Interaction_BA(Coffrage, b, h, fyk, classe, dha, HA, ØHA, D, Rehologie_Acier, fck, εc2, εcu2, εc3, εcu3, Rehologie_Beton, Δεb, Δεs, Δh, _3D, ncycle, Ni, Mi)
@@ -112,6 +112,7 @@ Public Class frmInteraction
             PbInter.Invalidate()
 
         Catch ex As Exception
+            ncycle = 0
             MessageBox.Show("Erreur: " & Environment.NewLine & ex.Message & Environment.NewLine & ex.StackTrace, _
                                   "Calculette béton armé", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -213,7 +214,7 @@ Public Class frmInteraction
             ElseIf Not IsNumeric(CbFe.Text) Then
                 EP1.SetError(Me.CbFe, "le champ n'est pas une valeur numérique !!") : Verif = False
             Else
-                EP1.SetError(Me.CbFe, "") : Verif = True
+                EP1.SetError(Me.CbFe, "") : Verif = False
             End If
         End Try
         'Rhéologie acier
@@ -551,6 +552,7 @@ Public Class frmInteraction
                             ' whole kN.
                             N = CInt(TxtInter3D_N.Text) / 1000
                         Else
+                            ncycle = 0
                             MessageBox.Show("Erreur: " & Environment.NewLine & "Défaut d'entrée de données sur le champ de texte Effort normal pour courbe d'interaction 3D", "Calculette béton armé", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Exit Select
                         End If
@@ -577,8 +579,8 @@ Public Class frmInteraction
         Dim X, Y As Double
         ' Each move with the button down forces a synchronous repaint, and each repaint turns the
         ' view by 2 degrees in the recorded direction. Speed therefore follows the number of
-        ' events, not the distance dragged. Affichage keeps its value, so any later repaint of
-        ' PbInter turns the view once more.
+        ' events, not the distance dragged. Affichage_rotation resets Affichage after turning, so
+        ' later repaints of PbInter keep the current angles.
         If e.Button = Windows.Forms.MouseButtons.Left Then
             X = e.X - Xrot1
             If X > 0 Then Affichage = 10 Else Affichage = 11
@@ -633,6 +635,7 @@ Public Class frmInteraction
             Case 13                 'Rotation vers le bas
                 Bas()
         End Select
+        Affichage = 1
         xp = PbInter.Width / 2
         yp = PbInter.Height / 2
         'X
@@ -712,6 +715,7 @@ Public Class frmInteraction
                 rotationXY = rotationXY + pasRotation
             Next
         Next
+        myPen.Dispose() : myPenTHICK.Dispose() : red1.Dispose() : blue1.Dispose() : green1.Dispose() : gold1.Dispose() : noir1.Dispose() : monBrosse.Dispose()
     End Sub
 
     Private Sub Preparation_affichage(ByRef red As Double, ByRef red1 As Double)
