@@ -26,7 +26,7 @@ Public Class frmMenu
 
         ' Asked on every close, whatever the close reason, including a Windows shutdown. Answering
         ' No cancels the close and keeps the whole application open.
-        Reponse = MsgBox("Voulez-vous quitter l'application ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Calculette Béton armé")
+        Reponse = MsgBox("Voulez-vous quitter l'application ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Calculette Béton armé")
         If Reponse = vbYes Then
             P = System.Diagnostics.Process.GetProcesses()
             For Each pp As System.Diagnostics.Process In P
@@ -92,8 +92,8 @@ Public Class frmMenu
             'Décompression du répertoire Aide
             If Not My.Computer.FileSystem.DirectoryExists(System.IO.Directory.GetCurrentDirectory().ToString & "\Aide") Then
                 ' Extraction runs only when the Aide folder is missing. The folder is created
-                ' before the extraction, so a failed extraction leaves it in place, possibly
-                ' empty, and later starts skip this step.
+                ' before the extraction; a failed extraction removes it again so that a later
+                ' start retries this step.
                 Try
                     Dim startPath As String = System.IO.Directory.GetCurrentDirectory().ToString & "\Aide.zip"
                     My.Computer.FileSystem.CreateDirectory(System.IO.Directory.GetCurrentDirectory().ToString & "\Aide")
@@ -105,6 +105,12 @@ Public Class frmMenu
                 Catch ex As Exception
                     Dim CaptionTxt As String = Me.Text
                     MessageBox.Show("Problème de décompression du fichier " & "Aide.zip" & System.Environment.NewLine & "Exception: " & ex.Message, CaptionTxt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Try
+                        If My.Computer.FileSystem.DirectoryExists(System.IO.Directory.GetCurrentDirectory().ToString & "\Aide") Then
+                            My.Computer.FileSystem.DeleteDirectory(System.IO.Directory.GetCurrentDirectory().ToString & "\Aide", FileIO.DeleteDirectoryOption.DeleteAllContents)
+                        End If
+                    Catch
+                    End Try
                 End Try
             End If
 
@@ -416,6 +422,7 @@ Public Class frmMenu
                 MessageBox.Show("Impossible d'accèder à Acrobat Reader!" & System.Environment.NewLine & "Lecture manuel d'utilisation abandonnée.", CaptionTxt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Return
             End If
+            Register.Close()
             'Récupération du path de l'application
             Dim Pathfile As String = My.Application.Info.DirectoryPath
             Dim ProcessInfo As New System.Diagnostics.ProcessStartInfo("AcroRd32.exe")
