@@ -558,7 +558,7 @@ Partial Public Class frmPoteau
 
         'ON VÉRIIFE BIEN QUE LA SAISIE EST SOUS FORME NUMÉRIQUE
         With Me.DgvHA
-            If Double.TryParse(.Item(k, j).Value.ToString, X) = False Then 'pas un nombre
+            If Double.TryParse(Convert.ToString(.Item(k, j).Value), X) = False Then 'pas un nombre
                 Try
                     titi = .Item(k, j).Value.ToString
                     Gestion_CelluleDbl(titi, Verif)
