@@ -536,6 +536,10 @@ Partial Public Class frmPoteau
         End If
         Dim LiEffor1() As String = {"KN", "MN", "Tonne", "Kg"}
         Dim LiEffor2() As String = {"KN.m", "MN.m", "Tonne.m", "Kg.m"}
+        CbEffNu1.Items.Clear()
+        CbEffNs1.Items.Clear()
+        CbEffNg.Items.Clear()
+        CbEffNq.Items.Clear()
         For j = 0 To UBound(LiEffor1)
             CbEffNu1.Items.Add(LiEffor1(j))
             CbEffNs1.Items.Add(LiEffor1(j))
@@ -546,6 +550,12 @@ Partial Public Class frmPoteau
         CbEffNs1.Text = CbEffNs1.Items(1).ToString()
         CbEffNg.Text = CbEffNg.Items(1).ToString()
         CbEffNq.Text = CbEffNq.Items(1).ToString()
+        CbEffMu1x.Items.Clear()
+        CbEffMu2x.Items.Clear()
+        CbEffMs1x.Items.Clear()
+        CbEffMs2x.Items.Clear()
+        CbEffMg.Items.Clear()
+        CbEffMq.Items.Clear()
         For j = 0 To UBound(LiEffor2)
             CbEffMu1x.Items.Add(LiEffor2(j))
             CbEffMu2x.Items.Add(LiEffor2(j))
@@ -606,10 +616,8 @@ Partial Public Class frmPoteau
             CbTinf.Text = CbTinf.Items(Tinf).ToString()
             CbClasse.Text = CbClasse.Items(Classe_Ciment).ToString()
         End If
-        If ChkbFluageMethodeGenerale.Checked = True Then
-            GeneralFluage = True
-        Else
-            GeneralFluage = False
+        If GeneralFluage = False Then
+            ChkbFluageMethodeGenerale.Checked = False
         End If
         If General = True Then
             ChkbMethodeGeneral.Checked = True
