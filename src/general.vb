@@ -216,7 +216,7 @@ Exit_Function:
 
     ''' <summary>
     ''' Splits a line into lower-case tokens in titi(1), titi(2) and so on, turning the first point
-    ''' of each token into a comma. Slots past the last token keep whatever an earlier call left
+    ''' of each token into the current culture's decimal separator. Slots past the last token keep whatever an earlier call left
     ''' there. posdeb limits a line to 15 tokens.
     ''' </summary>
     Public Sub LectureGen(toto As String, ByRef titi() As String)
@@ -250,11 +250,11 @@ Exit_Function:
             End If
         Loop Until posdeb(i) = 0
 
-        ' With the comma, the implicit string-to-number conversions in the caller parse under a
-        ' culture whose decimal separator is a comma.
+        ' With the current culture's decimal separator, the implicit string-to-number conversions
+        ' in the caller read the decimals correctly.
         For ichar = 0 To i
             deb = InStr(1, titi(ichar), ".")
-            If deb Then Mid(titi(ichar), deb) = ","
+            If deb Then titi(ichar) = Left(titi(ichar), deb - 1) & System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator & Mid(titi(ichar), deb + 1)
         Next ichar
 
         posdeb = Nothing ' rend la mémoire occupée au système
