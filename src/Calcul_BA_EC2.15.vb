@@ -413,7 +413,7 @@ Partial Module Calcul_BA_EC2
                         ' εuk. Example: fyd = 435, k = 1.08, εuk = 0.05 and a strain of 0.02 give
                         ' about 448. Any other Rehologie_Acier value leaves σsi at the previous
                         ' bar's stress.
-                        If εs_i < ε_1HA Then σsi = Es * εs_i Else If εs_i > 0.9 * εuk Then σsi = fyd Else σsi = fyd + fyd * (k - 1) * (εs_i - ε_1HA) / (εuk - ε_1HA)
+                        If εs_i < ε_1HA Then σsi = Es * εs_i Else If εs_i > 0.9 * εuk Then σsi = fyd + fyd * (k - 1) * (0.9 * εuk - ε_1HA) / (εuk - ε_1HA) Else σsi = fyd + fyd * (k - 1) * (εs_i - ε_1HA) / (εuk - ε_1HA)
                 End Select
                 A_i(i) = σsi * Ass(i)
                 Ti = Ti + A_i(i)
@@ -427,7 +427,7 @@ Partial Module Calcul_BA_EC2
                     Case 1
                         If εs_i < ε_1HA Then σsi = Es * εs_i Else σsi = fyd
                     Case 2
-                        If εs_i < ε_1HA Then σsi = Es * εs_i Else If εs_i > 0.9 * εuk Then σsi = fyd Else σsi = fyd + fyd * (k - 1) * (εs_i - ε_1HA) / (εuk - ε_1HA)
+                        If εs_i < ε_1HA Then σsi = Es * εs_i Else If εs_i > 0.9 * εuk Then σsi = fyd + fyd * (k - 1) * (0.9 * εuk - ε_1HA) / (εuk - ε_1HA) Else σsi = fyd + fyd * (k - 1) * (εs_i - ε_1HA) / (εuk - ε_1HA)
                 End Select
                 A_i(i) = σsi * Ass(i)
                 N_tendus = N_tendus + A_i(i)
@@ -692,7 +692,7 @@ Partial Module Calcul_BA_EC2
                     Case 1
                         If εs_i < σ_1HA Then σs_i = Es * εs_i Else σs_i = fyd
                     Case 2
-                        If εs_i < σ_1HA Then σs_i = Es * εs_i Else If εs_i > 0.9 * εuk Then σs_i = fyd Else σs_i = fyd + fyd * (k - 1) * (εs_i - σ_1HA) / (εuk - σ_1HA)
+                        If εs_i < σ_1HA Then σs_i = Es * εs_i Else If εs_i > 0.9 * εuk Then σs_i = fyd + fyd * (k - 1) * (0.9 * εuk - σ_1HA) / (εuk - σ_1HA) Else σs_i = fyd + fyd * (k - 1) * (εs_i - σ_1HA) / (εuk - σ_1HA)
                 End Select
                 A_i(i) = σs_i * Ass(i)
                 Ti = Ti + A_i(i)
@@ -708,7 +708,7 @@ Partial Module Calcul_BA_EC2
                         Case 1
                             If εs_i < σ_1HA Then σs_i = Es * εs_i Else σs_i = fyd
                         Case 2
-                            If εs_i < σ_1HA Then σs_i = Es * εs_i Else If εs_i > 0.9 * εuk Then σs_i = fyd Else σs_i = fyd + fyd * (k - 1) * (εs_i - σ_1HA) / (εuk - σ_1HA)
+                            If εs_i < σ_1HA Then σs_i = Es * εs_i Else If εs_i > 0.9 * εuk Then σs_i = fyd + fyd * (k - 1) * (0.9 * εuk - σ_1HA) / (εuk - σ_1HA) Else σs_i = fyd + fyd * (k - 1) * (εs_i - σ_1HA) / (εuk - σ_1HA)
                     End Select
 
                     A_i(i) = σs_i * Ass(i)
