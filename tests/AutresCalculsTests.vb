@@ -68,6 +68,8 @@ Public Class AutresCalculsTests
         Dim edit = Application.OpenForms.OfType(Of Global.Editeur.frmEdit)().Last()
         Assert.Contains("Dimensionnement recouvrement", edit.Rtb1.Text)
         Assert.Contains("315,0", edit.Rtb1.Text)
+        ' La ligne de l0 finit sur le nom de l'équation.
+        Assert.Contains("Eq(8.10)" & vbLf, edit.Rtb1.Text)
         edit.Dispose()
         f.Dispose()
     End Sub

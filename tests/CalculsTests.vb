@@ -206,6 +206,10 @@ Public Class CalculsTests
         Assert.Contains("6,55", note)
         Assert.Contains("LimFl", note)
         Assert.Contains("12,00", note)
+        ' Sans classe de béton, rien n'est calculé.
+        f.CbBeton.SelectedIndex = -1
+        f.BtnCalcul.PerformClick()
+        Assert.False(f.LblResult.Visible)
         f.Dispose()
     End Sub
 

@@ -40,6 +40,12 @@ Public Class FlexionTests
         Assert.Equal("1,56", f.LblAsup.Text)
         Assert.Equal("28,52", f.LblAinf.Text)
         f.Dispose()
+        ' Mu = 600 kN.m : µ = 0,532 > 0,5, même équilibre à α = 0,617 : Asup = 0,1807 / (0,45 x 435,5) = 9,22 cm² ;
+        ' Ainf = (1,1720 + 0,4014) / 434,8 = 36,19 cm².
+        f = Flexion_Rectangulaire("600")
+        Assert.Equal("9,22", f.LblAsup.Text)
+        Assert.Equal("36,19", f.LblAinf.Text)
+        f.Dispose()
     End Sub
 
     Private Shared Function Flexion_Te(Mu As String) As frmArmatLongitudT
@@ -84,6 +90,13 @@ Public Class FlexionTests
         Assert.Equal("9,21", f.LblSigBeton.Text)
         Assert.Equal("239,73", f.LblSigAcierInf.Text)
         Assert.Equal("S.O.", f.LblSigAcierSup.Text)
+        ' Ms = 300 kN.m : σs = 3 x 239,73 = 719,2 MPa dépasse 0,8 fyk, la note le dit.
+        f.TxtMs.Text = "300"
+        f.BtnCalcul.PerformClick()
+        f.BtnEdit.PerformClick()
+        Dim edit = Application.OpenForms.OfType(Of Global.Editeur.frmEdit)().Last()
+        Assert.Contains("719,2> 0.8.fyk = 400,0MPa  -> Non satisfaisant", edit.Rtb1.Text)
+        edit.Dispose()
         f.Dispose()
     End Sub
 
@@ -102,6 +115,12 @@ Public Class FlexionTests
         Assert.InRange(CDbl(f.LblAsup.Text), 5.6, 5.63)
         Assert.Equal(f.LblAsup.Text, f.LblAinf.Text)
         Assert.Contains(Notes(), Function(n) File.GetLastWriteTime(n) >= debut)
+        ' Nu = 0 : flexion simple, l'erreur sur N se rapporte à la résistance du béton seul.
+        f.TxtNu.Text = "0"
+        Using Repondre_Message(DialogResult.OK)
+            f.BtnCalcul.PerformClick()
+        End Using
+        Assert.Equal("10,27", f.LblAinf.Text)
         f.Dispose()
     End Sub
 

@@ -86,6 +86,12 @@ Public Class InteractionTests
         End Using
         ' Le dessin suivant n'a plus de courbe à tracer et ne lève rien.
         Assert.False(Courbe_Dessinee(f))
+        ' De même quand la lecture passe mais que la largeur (0,5 cm) est refusée à la vérification de cohérence.
+        f.Txtbw.Text = "0,5"
+        Using Repondre_Message(DialogResult.OK)
+            f.BtnCalcul.PerformClick()
+        End Using
+        Assert.False(Courbe_Dessinee(f))
         f.Dispose()
     End Sub
 

@@ -105,6 +105,20 @@ Public Class PoteauTests
     End Sub
 
     <Fact>
+    Sub Poteau_non_isole_amplifie_par_la_rigidite_nominale()
+        ' 2 HA16 + 2 HA20 : As = 4,02 + 6,28 = 10,30 cm². Non isolé, β = 1 : NB = 3,503 MN,
+        ' MEd = 0,0375 x (1 + 1 / (3,503 - 1)) = 0,052 MN.m.
+        Dim f = Poteau_30x30()
+        f.DgvHA.Rows(1).Cells(3).Value = "HA 20"
+        f.RbtnPotNonIsole.Checked = True
+        f.ChkbMethodeRigidite.Checked = True
+        f.BtnCalcul.PerformClick()
+        Assert.Contains("Composition armatures: 2 barres HA16 + 2 barres HA20 soit As = 10,30 cm².", f.RtBox.Text)
+        Assert.Contains("MEdMN.m  0,052", f.RtBox.Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Sub Poteau_sauvegarde_puis_relit_les_memes_valeurs()
         Dim f = Poteau_30x30()
         Dim fichier = Path.Combine(Directory.GetCurrentDirectory(), "data", "poteau.txt")
@@ -128,6 +142,10 @@ Public Class PoteauTests
         Assert.Equal(0.02, CDbl(g.TxtMs2x.Text))
         Assert.Equal("MN.m", g.CbEffMs2x.Text)
         Assert.Equal(2.0, CDbl(g.TxtPhiInf.Text))
+        ' Une seconde lecture garde une seule liste d'unités.
+        Repondre(g.OpenFileDialog1, fichier)
+        g.BtnFichier.PerformClick()
+        Assert.Equal(4, g.CbEffNu1.Items.Count)
         ' Zéro vide les champs.
         g.BtnZero.PerformClick()
         Assert.Equal("", g.Txtbw.Text)
