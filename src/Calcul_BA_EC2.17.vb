@@ -211,23 +211,23 @@ Partial Module Calcul_BA_EC2
                 boolMultiple = False
             End If
         End While
-        ' The lines stay 0.1 MN.m apart whatever nombre_decades is; it only sets how many are
-        ' drawn. For example, My_max 0.3 with nombre_decades 20 gives CInt(6) + 1 = 7 lines,
-        ' reaching 0.7.
+        ' The lines fall every 1 / nombre_decades MN.m, so the count drawn spans the range. For
+        ' example, My_max 0.3 with nombre_decades 20 gives CInt(6) + 1 = 7 lines, 0.05 apart,
+        ' reaching 0.35.
         nombre_decades_mx_max = CInt(nombre_decades * My_max) + 1
         For indice1 = 1 To nombre_decades_mx_max
-            g.DrawLine(penBleu, CSng(origin_x + pasy_axe * indice1 / 10), CSng(10), CSng(origin_x + pasy_axe * indice1 / 10), CSng(hauteur - 10))
+            g.DrawLine(penBleu, CSng(origin_x + pasy_axe * indice1 / nombre_decades), CSng(10), CSng(origin_x + pasy_axe * indice1 / nombre_decades), CSng(hauteur - 10))
             ' indice1 / 5 is a Double, so it equals its rounded value only for multiples of 5.
-            ' Every fifth line (each 0.5 MN.m) is therefore redrawn wider in light blue.
-            If indice1 / 5 = CInt(indice1 / 5) Then g.DrawLine(Pen_Light_Blue, CSng(origin_x + pasy_axe * indice1 / 10), CSng(10), CSng(origin_x + pasy_axe * indice1 / 10), CSng(hauteur - 10))
+            ' Every fifth line (each 5 / nombre_decades MN.m) is therefore redrawn wider in light blue.
+            If indice1 / 5 = CInt(indice1 / 5) Then g.DrawLine(Pen_Light_Blue, CSng(origin_x + pasy_axe * indice1 / nombre_decades), CSng(10), CSng(origin_x + pasy_axe * indice1 / nombre_decades), CSng(hauteur - 10))
         Next indice1
 
         ' The negative side reuses the nombre_decades found from My_max rather than searching
         ' again with My_min.
         multi_decades = CInt(nombre_decades * Math.Abs(My_min)) + 1
         For indice2 = 1 To multi_decades
-            g.DrawLine(penBleu, CSng(origin_x - pasy_axe * indice2 / 10), CSng(10), CSng(origin_x - pasy_axe * indice2 / 10), CSng(hauteur - 10))
-            If indice2 / 5 = CInt(indice2 / 5) Then g.DrawLine(Pen_Light_Blue, CSng(origin_x - pasy_axe * indice2 / 10), CSng(10), CSng(origin_x - pasy_axe * indice2 / 10), CSng(hauteur - 10))
+            g.DrawLine(penBleu, CSng(origin_x - pasy_axe * indice2 / nombre_decades), CSng(10), CSng(origin_x - pasy_axe * indice2 / nombre_decades), CSng(hauteur - 10))
+            If indice2 / 5 = CInt(indice2 / 5) Then g.DrawLine(Pen_Light_Blue, CSng(origin_x - pasy_axe * indice2 / nombre_decades), CSng(10), CSng(origin_x - pasy_axe * indice2 / nombre_decades), CSng(hauteur - 10))
         Next indice2
 
         ' Cases are tested from the top down, so each branch covers My_max from its own bound up
