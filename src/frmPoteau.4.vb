@@ -356,8 +356,8 @@ Partial Public Class frmPoteau
     End Sub
     ''' <summary>
     ''' Splits one line into space-separated fields in titi(1), titi(2) and so on. It then turns the
-    ''' first "." of each field into ",", so the later implicit conversions read the value under a
-    ''' culture that uses a decimal comma. Example: " 1&lt;tab&gt;0.25  0.30" gives titi(1)="1",
+    ''' first "." of each field into the current culture's decimal separator, so the later implicit
+    ''' conversions read the value. Example, under a culture that uses a decimal comma: " 1&lt;tab&gt;0.25  0.30" gives titi(1)="1",
     ''' titi(2)="0,25", titi(3)="0,30". Slots past the last field are not cleared and keep text from
     ''' an earlier line. The caller's array bound sets the maximum number of fields.
     ''' </summary>
@@ -394,7 +394,7 @@ Partial Public Class frmPoteau
             ' debut(p) is reused here as scratch for the dot position. Only the first dot in a
             ' field is replaced, in place, by the Mid$ assignment.
             debut(p) = InStr(1, titi(tata), ".", vbBinaryCompare)
-            If debut(p) <> 0 Then Mid$(titi(tata), debut(p)) = ","
+            If debut(p) <> 0 Then Mid$(titi(tata), debut(p)) = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
         Next
     End Sub
     ''' <summary>
