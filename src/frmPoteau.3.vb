@@ -554,20 +554,20 @@ Partial Public Class frmPoteau
     ''' Double.TryParse rejects is normalised by Gestion_CelluleDbl and converted again.
     ''' </summary>
     Private Sub Lecture_Cellule(ByVal k As Integer, ByVal j As Integer, ByRef X As Double, ByRef Verif As Boolean)
-        Dim titi As String
+        Dim texte_cellule As String
 
         'ON VÉRIIFE BIEN QUE LA SAISIE EST SOUS FORME NUMÉRIQUE
         With Me.DgvHA
             If Double.TryParse(Convert.ToString(.Item(k, j).Value), X) = False Then 'pas un nombre
                 Try
-                    titi = .Item(k, j).Value.ToString
-                    Gestion_CelluleDbl(titi, Verif)
+                    texte_cellule = .Item(k, j).Value.ToString
+                    Gestion_CelluleDbl(texte_cellule, Verif)
                     If Verif = False Then
                         DgvHA.Rows.Item(j).ErrorText = "La valeur n'est pas numérique"
                     Else
-                        ' titi now holds the normalised text, so the minus sign has been removed
+                        ' texte_cellule now holds the normalised text, so the minus sign has been removed
                         ' and "." replaced by ",".
-                        X = titi
+                        X = texte_cellule
                     End If
 
                 Catch ex As Exception
@@ -580,20 +580,20 @@ Partial Public Class frmPoteau
     End Sub
 
     ''' <summary>
-    ''' toto is ByRef, so the caller receives the normalised text. Verif is only set to False, never
+    ''' texte is ByRef, so the caller receives the normalised text. Verif is only set to False, never
     ''' back to True.
     ''' </summary>
-    Private Sub Gestion_CelluleDbl(ByRef toto As String, ByRef Verif As Boolean)
+    Private Sub Gestion_CelluleDbl(ByRef texte As String, ByRef Verif As Boolean)
         Dim test As Double, compteur As Integer = 0
 
-        toto = LCase(toto)          'on met tout en minuscule
-        toto = Trim(toto)           'on retire les espaces en début et fin de chaine de caractère
+        texte = LCase(texte)          'on met tout en minuscule
+        texte = Trim(texte)           'on retire les espaces en début et fin de chaine de caractère
         ' "2.5" becomes "2,5", which parses as 2.5 under a comma-decimal culture.
-        toto = Replace(toto, ".", ",")
+        texte = Replace(texte, ".", ",")
         ' Removing "-" makes a negative entry positive: "-3" becomes "3".
-        toto = Replace(toto, "-", "")
+        texte = Replace(texte, "-", "")
 
-        If Double.TryParse(toto, test) = False Then 'pas un nombre
+        If Double.TryParse(texte, test) = False Then 'pas un nombre
             Verif = False
         End If
     End Sub

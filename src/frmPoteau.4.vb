@@ -223,8 +223,8 @@ Partial Public Class frmPoteau
                       Courbure As Boolean, ByRef _
                       Verif As Boolean)
         Dim stream1 As StreamReader = Nothing
-        ' titi is shared by every LectureGen call, and its bound limits a line to 30 fields.
-        Dim chaine1, titi(0 To 30) As String
+        ' mots is shared by every LectureGen call, and its bound limits a line to 30 fields.
+        Dim chaine1, mots(0 To 30) As String
         Verif = True
         Dim i, nbvhA As Integer
         Dim PossessseurV As String = "A_faire"
@@ -233,33 +233,33 @@ Partial Public Class frmPoteau
             stream1 = File.OpenText(filename)
             chaine1 = stream1.ReadLine()
             chaine1 = stream1.ReadLine()
-            LectureGen(chaine1, titi)
-            PossessseurV = titi(1)
+            LectureGen(chaine1, mots)
+            PossessseurV = mots(1)
             chaine1 = stream1.ReadLine()
-            LectureGen(chaine1, titi)
-            PossessseurD = titi(1)
+            LectureGen(chaine1, mots)
+            PossessseurD = mots(1)
 
             chaine1 = stream1.ReadLine()
             chaine1 = stream1.ReadLine()
-            LectureGen(chaine1, titi)
-            Coffrage = titi(1)
-            b = titi(2)
-            h = titi(3)
+            LectureGen(chaine1, mots)
+            Coffrage = mots(1)
+            b = mots(2)
+            h = mots(3)
             chaine1 = stream1.ReadLine()
-            LectureGen(chaine1, titi)
-            ImperAN = titi(1)
-            Isole = titi(2)
+            LectureGen(chaine1, mots)
+            ImperAN = mots(1)
+            Isole = mots(2)
 
             chaine1 = stream1.ReadLine()
-            LectureGen(chaine1, titi)
-            fyk = titi(1)
-            classe = titi(2)
+            LectureGen(chaine1, mots)
+            fyk = mots(1)
+            classe = mots(2)
 
             chaine1 = stream1.ReadLine()
-            LectureGen(chaine1, titi)
+            LectureGen(chaine1, mots)
             ' This count decides how many layer lines follow, so a wrong count misaligns every
             ' later field.
-            nbvhA = titi(1)
+            nbvhA = mots(1)
             ' ReDim replaces the caller's arrays (ByRef) with nbvhA + 1 slots. Layer k goes to
             ' index k and index 0 stays unused. With nbvhA = 0, no layer lines are read.
             ReDim dHA(nbvhA)
@@ -267,82 +267,82 @@ Partial Public Class frmPoteau
             ReDim ØHA(nbvhA)
             For i = 1 To nbvhA
                 chaine1 = stream1.ReadLine()
-                LectureGen(chaine1, titi)
-                dHA(i) = titi(1)
-                nbha(i) = titi(2)
-                ØHA(i) = titi(3)
+                LectureGen(chaine1, mots)
+                dHA(i) = mots(1)
+                nbha(i) = mots(2)
+                ØHA(i) = mots(3)
             Next
             chaine1 = stream1.ReadLine()
-            LectureGen(chaine1, titi)
-            fck = titi(1)
+            LectureGen(chaine1, mots)
+            fck = mots(1)
 
             chaine1 = stream1.ReadLine()
             chaine1 = stream1.ReadLine()
-            LectureGen(chaine1, titi)
-            L = titi(1)
-            Kx = titi(2)
-            Ky = titi(3)
+            LectureGen(chaine1, mots)
+            L = mots(1)
+            Kx = mots(2)
+            Ky = mots(3)
 
             chaine1 = stream1.ReadLine()
-            LectureGen(chaine1, titi)
-            I1g = titi(1)
-            L1g = titi(2)
-            µ1g = titi(3)
-            I1d = titi(4)
-            L1d = titi(5)
-            µ1d = titi(6)
-            I1b = titi(7)
-            L1b = titi(8)
+            LectureGen(chaine1, mots)
+            I1g = mots(1)
+            L1g = mots(2)
+            µ1g = mots(3)
+            I1d = mots(4)
+            L1d = mots(5)
+            µ1d = mots(6)
+            I1b = mots(7)
+            L1b = mots(8)
 
             chaine1 = stream1.ReadLine()
-            LectureGen(chaine1, titi)
-            I2g = titi(1)
-            L2g = titi(2)
-            µ2g = titi(3)
-            I2d = titi(4)
-            L2d = titi(5)
-            µ2d = titi(6)
-            I2h = titi(7)
-            L2h = titi(8)
-            Contrevente = titi(9)
-
-            chaine1 = stream1.ReadLine()
-            chaine1 = stream1.ReadLine()
-            LectureGen(chaine1, titi)
-            Nu = titi(1)
-            Mu1x = titi(2)
-            Mu2x = titi(3)
-            Nsqp = titi(4)
-            Msqp1x = titi(5)
-            Msqp2x = titi(6)
-            C0x = titi(7)
-
-            chaine1 = stream1.ReadLine()
-            LectureGen(chaine1, titi)
-            Mg = titi(1)
-            Ng = titi(2)
-            Mq = titi(3)
-            Nq = titi(4)
-            PPpoteau = titi(5)
-            typeEffort = titi(6)
+            LectureGen(chaine1, mots)
+            I2g = mots(1)
+            L2g = mots(2)
+            µ2g = mots(3)
+            I2d = mots(4)
+            L2d = mots(5)
+            µ2d = mots(6)
+            I2h = mots(7)
+            L2h = mots(8)
+            Contrevente = mots(9)
 
             chaine1 = stream1.ReadLine()
             chaine1 = stream1.ReadLine()
-            LectureGen(chaine1, titi)
-            PhiImpose = titi(1)
-            φinf = titi(2)
-            Classe_Ciment = titi(3)
-            t0 = titi(4)
-            tinf = titi(5)
-            RH = titi(6)
+            LectureGen(chaine1, mots)
+            Nu = mots(1)
+            Mu1x = mots(2)
+            Mu2x = mots(3)
+            Nsqp = mots(4)
+            Msqp1x = mots(5)
+            Msqp2x = mots(6)
+            C0x = mots(7)
 
             chaine1 = stream1.ReadLine()
-            LectureGen(chaine1, titi)
-            General = titi(1)
-            GeneralFluage = titi(2)
-            ΔN = titi(3)
-            Rigidite = titi(4)
-            Courbure = titi(5)
+            LectureGen(chaine1, mots)
+            Mg = mots(1)
+            Ng = mots(2)
+            Mq = mots(3)
+            Nq = mots(4)
+            PPpoteau = mots(5)
+            typeEffort = mots(6)
+
+            chaine1 = stream1.ReadLine()
+            chaine1 = stream1.ReadLine()
+            LectureGen(chaine1, mots)
+            PhiImpose = mots(1)
+            φinf = mots(2)
+            Classe_Ciment = mots(3)
+            t0 = mots(4)
+            tinf = mots(5)
+            RH = mots(6)
+
+            chaine1 = stream1.ReadLine()
+            LectureGen(chaine1, mots)
+            General = mots(1)
+            GeneralFluage = mots(2)
+            ΔN = mots(3)
+            Rigidite = mots(4)
+            Courbure = mots(5)
 
         Catch ex As Exception
             MsgBox("Erreur lors de la lecture du fichier: " + Environment.NewLine + ex.Message + ex.StackTrace, MsgBoxStyle.Critical, Text)
@@ -355,46 +355,46 @@ Partial Public Class frmPoteau
         End Try
     End Sub
     ''' <summary>
-    ''' Splits one line into space-separated fields in titi(1), titi(2) and so on. It then turns the
+    ''' Splits one line into space-separated fields in mots(1), mots(2) and so on. It then turns the
     ''' first "." of each field into the current culture's decimal separator, so the later implicit
-    ''' conversions read the value. Example, under a culture that uses a decimal comma: " 1&lt;tab&gt;0.25  0.30" gives titi(1)="1",
-    ''' titi(2)="0,25", titi(3)="0,30". Slots past the last field are not cleared and keep text from
+    ''' conversions read the value. Example, under a culture that uses a decimal comma: " 1&lt;tab&gt;0.25  0.30" gives mots(1)="1",
+    ''' mots(2)="0,25", mots(3)="0,30". Slots past the last field are not cleared and keep text from
     ''' an earlier line. The caller's array bound sets the maximum number of fields.
     ''' </summary>
-    Private Sub LectureGen(ByVal toto As String, ByRef titi() As String)
+    Private Sub LectureGen(ByVal chaine_lue As String, ByRef mots() As String)
         Dim p As Integer
-        Dim tata As Integer, tutu As String
+        Dim n As Integer, chaine As String
         Dim debut(0 To 45) As Integer
-        toto = Trim(toto)
+        chaine_lue = Trim(chaine_lue)
         ' Strings.Trim removes only spaces. So the tab replacement sits between two trims: tabs at
         ' either end become spaces, and the second Trim then removes them.
-        toto = toto.Replace(vbTab, " ")
-        toto = Trim(toto)
-        ' tata always holds the length of the text still to split, so Right(tutu, tata - debut(p))
+        chaine_lue = chaine_lue.Replace(vbTab, " ")
+        chaine_lue = Trim(chaine_lue)
+        ' n always holds the length of the text still to split, so Right(chaine, n - debut(p))
         ' keeps exactly what follows the space.
-        tata = Len(toto)
+        n = Len(chaine_lue)
         p = 0
         debut(1) = 1
-        titi(1) = toto
-        ' An empty line ends with p = 1 and titi(1) = "", which fails when the caller converts it
+        mots(1) = chaine_lue
+        ' An empty line ends with p = 1 and mots(1) = "", which fails when the caller converts it
         ' to a number.
         Do
             p = p + 1
-            debut(p) = InStr(1, titi(p), " ", vbBinaryCompare)
-            tutu = titi(p)
+            debut(p) = InStr(1, mots(p), " ", vbBinaryCompare)
+            chaine = mots(p)
             If debut(p) <> 0 Then
-                titi(p) = Strings.Left(tutu, debut(p) - 1)
-                titi(p + 1) = Strings.Right(tutu, tata - debut(p))
+                mots(p) = Strings.Left(chaine, debut(p) - 1)
+                mots(p + 1) = Strings.Right(chaine, n - debut(p))
                 ' Trimming the remainder makes a run of spaces act as a single separator.
-                titi(p + 1) = Trim(titi(p + 1))
-                tata = Len(titi(p + 1))
+                mots(p + 1) = Trim(mots(p + 1))
+                n = Len(mots(p + 1))
             End If
         Loop While debut(p) <> 0
-        For tata = 0 To p
+        For n = 0 To p
             ' debut(p) is reused here as scratch for the dot position. Only the first dot in a
             ' field is replaced, in place, by the Mid$ assignment.
-            debut(p) = InStr(1, titi(tata), ".", vbBinaryCompare)
-            If debut(p) <> 0 Then Mid$(titi(tata), debut(p)) = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
+            debut(p) = InStr(1, mots(n), ".", vbBinaryCompare)
+            If debut(p) <> 0 Then Mid$(mots(n), debut(p)) = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
         Next
     End Sub
     ''' <summary>

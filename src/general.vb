@@ -215,46 +215,46 @@ Exit_Function:
     End Sub
 
     ''' <summary>
-    ''' Splits a line into lower-case tokens in titi(1), titi(2) and so on, turning the first point
+    ''' Splits a line into lower-case tokens in mots(1), mots(2) and so on, turning the first point
     ''' of each token into the current culture's decimal separator. Slots past the last token keep whatever an earlier call left
     ''' there. posdeb limits a line to 15 tokens.
     ''' </summary>
-    Public Sub LectureGen(toto As String, ByRef titi() As String)
+    Public Sub LectureGen(chaine_lue As String, ByRef mots() As String)
         Dim ichar As Integer
         Dim deb As Integer
         Dim i As Integer
         Dim posdeb(15) As Integer
         Dim chaine As String
 
-        toto = LCase(toto)
-        toto = Trim(toto)
+        chaine_lue = LCase(chaine_lue)
+        chaine_lue = Trim(chaine_lue)
 
-        titi(1) = Left(toto, 1)
-        ichar = Len(toto)
+        mots(1) = Left(chaine_lue, 1)
+        ichar = Len(chaine_lue)
         'lecture d'une donnée
         i = 0
         posdeb(1) = 1
-        titi(1) = toto
-        ' ichar always holds the length of titi(i), so Right keeps the rest. For "1.5  200", deb
+        mots(1) = chaine_lue
+        ' ichar always holds the length of mots(i), so Right keeps the rest. For "1.5  200", deb
         ' is 4 and Right keeps 5 characters; Trim gives "200".
         Do
             i = i + 1
-            deb = InStr(1, titi(i), " ")
+            deb = InStr(1, mots(i), " ")
             posdeb(i) = deb
-            chaine = titi(i)
+            chaine = mots(i)
             If deb Then
-                titi(i) = Left(chaine, deb - 1)
-                titi(i + 1) = Right(chaine, ichar - deb)
-                titi(i + 1) = Trim(titi(i + 1))
-                ichar = Len(titi(i + 1))
+                mots(i) = Left(chaine, deb - 1)
+                mots(i + 1) = Right(chaine, ichar - deb)
+                mots(i + 1) = Trim(mots(i + 1))
+                ichar = Len(mots(i + 1))
             End If
         Loop Until posdeb(i) = 0
 
         ' With the current culture's decimal separator, the implicit string-to-number conversions
         ' in the caller read the decimals correctly.
         For ichar = 0 To i
-            deb = InStr(1, titi(ichar), ".")
-            If deb Then titi(ichar) = Left(titi(ichar), deb - 1) & System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator & Mid(titi(ichar), deb + 1)
+            deb = InStr(1, mots(ichar), ".")
+            If deb Then mots(ichar) = Left(mots(ichar), deb - 1) & System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator & Mid(mots(ichar), deb + 1)
         Next ichar
 
         posdeb = Nothing ' rend la mémoire occupée au système
