@@ -651,7 +651,7 @@ Partial Module Calcul_BA_EC2
         If Section_Verifie = False And Section_Superieure Then
             '
             etot(1) = Mext / Ne
-            etot(2) = Mext / Ne + Bilan(10) * (L0 / 3.141592653589793) ^ 2
+            etot(2) = Mext / Ne + Bilan(10) * (L0 / Math.PI) ^ 2
             εclim = Bilan(1)
             εt = Bilan(2)
             εt = εt + 90.0# * σsTemp
