@@ -513,7 +513,7 @@ Partial Module Calcul_BA_EC2
 
 
             Else
-                α = (1 - (1 - 2 * Ku) ^ 0.5) / lamda
+                α = (1 - Math.Max(0, 1 - 2 * Ku) ^ 0.5) / lamda
                 Zu = Zc * (1 - lamda * α / 2)
                 εi = εcu2 * (1 - α) / α
                 hi = εcu2
