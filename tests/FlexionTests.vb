@@ -75,6 +75,12 @@ Public Class FlexionTests
         Dim f = Flexion_Te("1400")
         Assert.Equal("66,28", f.LblAinf.Text)
         f.Dispose()
+        ' Mu = 3 000 kN.m : µ de l'âme au-delà de 0,5, il faudrait des aciers comprimés ; le calcul s'arrête.
+        Using Repondre_Message(DialogResult.OK)
+            f = Flexion_Te("3000")
+        End Using
+        Assert.Equal("0,00", f.LblAinf.Text)
+        f.Dispose()
     End Sub
 
     <Fact>
