@@ -404,6 +404,9 @@ Partial Module Calcul_BA_EC2
 
         'Détermination de la contrainte béton
         σc = η * fck / γc
+        ' The loops' relative error on N is taken against Nu, or with Nu = 0 against the concrete
+        ' section resistance b·h·σc.
+        Dim N_reference As Double = If(Nu <> 0, Nu, b * h * σc)
 
         'Détermination des déformations de l'acier (en ‰)
         Select Case Classe
@@ -536,12 +539,11 @@ Partial Module Calcul_BA_EC2
                 End If
 
                 ' The test is relative. With Nu = 1 MN and TauxErreur = 0.0001, a Ned within 0.1
-                ' kN is accepted. With Nu = 0 the error is taken relative to the concrete section
-                ' resistance b·h·σc instead.
-                If Math.Abs((Ned - Nu) / If(Nu <> 0, Nu, b * h * σc)) < TauxErreur Then
+                ' kN is accepted.
+                If Math.Abs((Ned - Nu) / N_reference) < TauxErreur Then
 
                     'la valeur Ned est correcte pour cette section d'acier, on sort de la boucle
-                    ErreurRetenue = Math.Abs((Ned - Nu) / If(Nu <> 0, Nu, b * h * σc))
+                    ErreurRetenue = Math.Abs((Ned - Nu) / N_reference)
                     ' The converged xu, error, strains and stresses are kept for the result table.
                     ' AinfC mirrors Ainf because both layers are equal.
                     NedRetenu = Ned
@@ -653,10 +655,10 @@ Partial Module Calcul_BA_EC2
                     Flex_Comp_Incline_As2Tendu(εcu2, εud, h, g, xu, fyd, Es, λ, b, σc, k, εud, MedA, Ned, A, εs1, σs1, εs2, σs2)
                 End If
 
-                If Math.Abs((Ned - Nu) / If(Nu <> 0, Nu, b * h * σc)) < TauxErreur Then
+                If Math.Abs((Ned - Nu) / N_reference) < TauxErreur Then
 
                     'la valeur Ned est correcte pour cette section d'acier, on sort de la boucle
-                    ErreurRetenue = Math.Abs((Ned - Nu) / If(Nu <> 0, Nu, b * h * σc))
+                    ErreurRetenue = Math.Abs((Ned - Nu) / N_reference)
                     NedRetenu = Ned
                     xuRetenu = xu
                     Ainf = A
