@@ -130,7 +130,7 @@ Partial Module Calcul_BA_EC2
         End If
 
         'Diamètre des armatures transversales
-        ØT_EC = Math.Min(ØHA(1) / 4, 0.006)
+        ØT_EC = Math.Max(ØHA(1) / 4, 0.006)
         If ØT_EC > 0.0064 Then
             Dim Esp() As Double = {0.006, 0.008, 0.01, 0.012, 0.014, 0.016, 0.02, 0.025}
             For jj As Integer = 6 To 0 Step -1
@@ -269,6 +269,8 @@ Partial Module Calcul_BA_EC2
                                                    Section_Superieure)
 
                     Case 3 'Section circulaire
+                        ' No general method for a circular section: it is not run.
+                        Med_General = 100
                 End Select
 
                 ' The curvature file and plot are produced when the section passes or when a
@@ -350,8 +352,9 @@ Partial Module Calcul_BA_EC2
         rtf.WriteString(" ● Effort normal : " & Nu.ToString("#0.000") & " MN.")
         rtf.NewLine()
         ' The retained moment is the smallest of the methods run. Comparisons are strict, so with
-        ' two equal minima no branch applies, Med_Retenu keeps its initial 0 and Titre keeps its
-        ' last text. A short column runs none of them and keeps M0Ed, set above.
+        ' two equal minima (no method run, or none giving a bounded moment) no branch applies and
+        ' the moment is taken as unbounded. A short column runs none of them and keeps M0Ed, set
+        ' above.
         If Med_General < Med_Rigidite And Med_General < Med_Courbure Then
             Med_Retenu = Med_General
             Titre = "Méthode générale"
@@ -361,6 +364,9 @@ Partial Module Calcul_BA_EC2
         ElseIf Med_Courbure < Med_Rigidite And Med_Courbure < Med_General Then
             Med_Retenu = Med_Courbure
             Titre = "Méthode Courbure Nominale"
+        ElseIf Not (λsup < λlim And λinf < λlim) Then
+            Med_Retenu = Double.PositiveInfinity
+            Titre = "méthode cochée : moment non borné ou non calculé"
         End If
         rtf.WriteString(" ● Moment : " & Med_Retenu.ToString("#0.000") & " MN.m" & "  établi suivant la " & Titre)
         rtf.NewLine()
@@ -562,16 +568,16 @@ Partial Module Calcul_BA_EC2
         k1 = 0.0
         k2 = 0.0
 
-        ' Lengths under 1 mm are reset to 1 to avoid dividing by zero. The resets are nested, so
-        ' L1g is only reset when L1b was also reset, and L1d only when both were.
+        ' Lengths under 1 mm are reset to 1 to avoid dividing by zero; each one is reset on its
+        ' own.
         If L1b < 0.001 Then
             L1b = 1.0
-            If L1g < 0.001 Then
-                L1g = 1.0
-                If L1d < 0.001 Then
-                    L1d = 1.0
-                End If
-            End If
+        End If
+        If L1g < 0.001 Then
+            L1g = 1.0
+        End If
+        If L1d < 0.001 Then
+            L1d = 1.0
         End If
 
         ' k is the column stiffness over the restraining beam stiffness at the node. A zero
@@ -580,12 +586,12 @@ Partial Module Calcul_BA_EC2
 
         If L2h < 0.001 Then
             L2h = 1.0
-            If L2g < 0.001 Then
-                L2g = 1.0
-                If L2d < 0.001 Then
-                    L2d = 1.0
-                End If
-            End If
+        End If
+        If L2g < 0.001 Then
+            L2g = 1.0
+        End If
+        If L2d < 0.001 Then
+            L2d = 1.0
         End If
 
         k2 = (Inerp / L + I2h / L2h) / (µ2g * I2g / L2g + µ2d * I2d / L2d)
@@ -655,9 +661,8 @@ Partial Module Calcul_BA_EC2
         ω = (nu - nr) / (nu - nbal)
         If ω > 1.0 Then ω = 1.0
         εyd = fyd / Es
-        ' d is set only when there are exactly two bar groups, and it is then taken from the
-        ' second one.
-        If UBound(nbHA) = 2 Then d = dsHA(2)
+        ' d is taken from the last bar group, the deepest one.
+        d = dsHA(UBound(nbHA))
         '1/r0 = εyd / (0.45 d)
         Inv_r0 = εyd / (0.45 * d)
         'calcul de la courbure totale 1/r = Kr.Kφ.1/r0 (5.34 EC2)

@@ -455,9 +455,12 @@ Partial Module Calcul_BA_EC2
         ' Example: Ic = 3.74 and L0 = 4 give Ncr = 9.87 * 3.74 / 16 = 2.31 MN.
         Ncr = Math.PI ^ 2 * Ic / (L0 ^ 2)           '- charge critique - eq. 5.38 -
         ' With Ned = 1.2 the factor is 1 + 1.234 / (2.31 / 1.2 - 1) = 2.33. Ned = 0 makes Ncr /
-        ' Ned infinite and Med = M0ed. With βm nonzero, Ned = Ncr divides by zero and gives an
-        ' infinite Med, and Ned above Ncr makes the fraction negative.
-        Med = M0ed * (1 + βm / ((Ncr / Ned) - 1))   '- moment total amplifié du 2nd ordre - eq. 5.32 -
+        ' Ned infinite and Med = M0ed. At or above Ncr the column buckles and Med has no bound.
+        If Ned < Ncr Then
+            Med = M0ed * (1 + βm / ((Ncr / Ned) - 1))   '- moment total amplifié du 2nd ordre - eq. 5.32 -
+        Else
+            Med = Double.PositiveInfinity
+        End If
 
         ' The table is written only after Med is set, so it shows the final amplified value.
         Tableau_Methode_Rigidite_Nominale(λ0, K1, φef, f, K2, Ics, Ity, Ic, βm, C0x, Ned, Ncr, M0ed, Med, rtf)

@@ -119,6 +119,57 @@ Public Class PoteauTests
     End Sub
 
     <Fact>
+    Sub Poteau_cadres_et_longueur_de_flambement_calculee()
+        ' HA32 au premier lit : cadres Ø 32/4 = 8 mm (§9.5.3(1)). Kfl calculé, nœud inférieur sans poutre à gauche :
+        ' k1 = (0,000675/3 + 0,000675/3) / (0,005/5) = 0,45 ; k2 = 0,000225 / 0,001 = 0,225 ;
+        ' Kfl = 0,5.√((1 + 0,45/0,9)(1 + 0,225/0,675)) = 0,707.
+        Dim f = Poteau_30x30()
+        f.DgvHA.Rows(0).Cells(3).Value = "HA 32"
+        f.TxtKflx.Text = "" : f.TxtKfly.Text = ""
+        f.ChkbPotinf.Checked = True : f.TxtI1b.Text = "0,000675" : f.TxtL1b.Text = "3"
+        f.ChkbPoutDinf.Checked = True : f.TxtI1d.Text = "0,005" : f.TxtL1d.Text = "5" : f.Txtmu1d.Text = "1"
+        f.ChkbPoutDsup.Checked = True : f.TxtI2d.Text = "0,005" : f.TxtL2d.Text = "5" : f.Txtmu2d.Text = "1"
+        f.BtnCalcul.PerformClick()
+        Assert.Contains("Ø HA cadresHA8", f.RtBox.Text)
+        Assert.Contains("k10,450", f.RtBox.Text)
+        Assert.Contains("Kfl0,707", f.RtBox.Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Sub Poteau_courbure_nominale_sur_trois_lits()
+        ' d = 25 cm, le lit le plus bas : 1/r0 = 2,174 ‰ / (0,45 x 0,25) ; Kr = 0,719, Kφ = 1,329, e2 = 1/r.l0²/10 = 16,6 mm,
+        ' MEd = 0,0375 + 1 x 0,0166 = 0,054 MN.m.
+        Dim f = Poteau_30x30()
+        f.TxtNbLit.Text = "3"
+        f.DgvHA.Rows(1).Cells(1).Value = "15"
+        f.DgvHA.Rows.Add("3", "25", "2", "HA 16")
+        f.ChkbMethodeGeneral.Checked = False : f.chkbMethodeCourbure.Checked = True
+        f.BtnCalcul.PerformClick()
+        Assert.Contains("Moment : 0,054 MN.m  établi suivant la Méthode Courbure Nominale", f.RtBox.Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Sub Poteau_sans_moment_du_second_ordre_borne_ne_satisfait_pas()
+        ' L = 8 m : NEd = 1 MN dépasse Ncr (≈ 0,5 MN), le poteau flambe.
+        Dim f = Poteau_30x30()
+        f.txtL.Text = "8"
+        f.ChkbMethodeGeneral.Checked = False : f.ChkbMethodeRigidite.Checked = True
+        f.BtnCalcul.PerformClick()
+        Assert.Contains("MEdMN.m+Infini", f.RtBox.Text)
+        Assert.Contains("La section du poteau ne satisfait pas les conditions de résistances.", f.RtBox.Text)
+        f.Dispose()
+        ' Section circulaire : la méthode générale, seule cochée, n'a pas de cas circulaire.
+        f = Poteau_30x30()
+        f.RbtnCirculaire.Checked = True
+        f.BtnCalcul.PerformClick()
+        Assert.Contains("Moment : +Infini MN.m  établi suivant la méthode cochée : moment non borné ou non calculé", f.RtBox.Text)
+        Assert.Contains("La section du poteau ne satisfait pas les conditions de résistances.", f.RtBox.Text)
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Sub Poteau_sauvegarde_puis_relit_les_memes_valeurs()
         Dim f = Poteau_30x30()
         Dim fichier = Path.Combine(Directory.GetCurrentDirectory(), "data", "poteau.txt")
