@@ -228,6 +228,8 @@ Partial Module Calcul_BA_EC2
             rtf.WriteEndGroup()
             Med_Retenu = M0Ed : Titre = "théorie du premier ordre (M0Ed, §6.1(4))"
         Else
+            ' Kept when no method below gives a single smallest, bounded moment.
+            Med_Retenu = Double.PositiveInfinity : Titre = "méthode cochée : moment non borné ou non calculé"
 
             If General = True Then
                 rtf.WriteStartGroup()
@@ -353,8 +355,7 @@ Partial Module Calcul_BA_EC2
         rtf.NewLine()
         ' The retained moment is the smallest of the methods run. Comparisons are strict, so with
         ' two equal minima (no method run, or none giving a bounded moment) no branch applies and
-        ' the moment is taken as unbounded. A short column runs none of them and keeps M0Ed, set
-        ' above.
+        ' the unbounded moment set above is kept. A short column runs none of them and keeps M0Ed.
         If Med_General < Med_Rigidite And Med_General < Med_Courbure Then
             Med_Retenu = Med_General
             Titre = "Méthode générale"
@@ -364,9 +365,6 @@ Partial Module Calcul_BA_EC2
         ElseIf Med_Courbure < Med_Rigidite And Med_Courbure < Med_General Then
             Med_Retenu = Med_Courbure
             Titre = "Méthode Courbure Nominale"
-        ElseIf Not (λsup < λlim And λinf < λlim) Then
-            Med_Retenu = Double.PositiveInfinity
-            Titre = "méthode cochée : moment non borné ou non calculé"
         End If
         rtf.WriteString(" ● Moment : " & Med_Retenu.ToString("#0.000") & " MN.m" & "  établi suivant la " & Titre)
         rtf.NewLine()
